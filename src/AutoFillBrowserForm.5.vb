@@ -1,0 +1,381 @@
+Imports System.IO
+Imports SHDocVw
+
+Partial Public Class AutoFillBrowserForm
+    Inherits System.Windows.Forms.Form
+
+#Region "NEW CODE"
+
+    Private Sub CopyPage(ByVal sender As Object, ByVal e As EventArgs)
+        Try
+            WebBrowser.ExecWB(OLECMDID.OLECMDID_COPY, OLECMDEXECOPT.OLECMDEXECOPT_DODEFAULT, System.Reflection.Missing.Value, System.Reflection.Missing.Value)
+        Catch ex As Exception
+            MsgBox(ex.Message.ToString(), MsgBoxStyle.Information, StringDecryptor.Decrypt("", 965029348))
+        End Try
+    End Sub
+
+    Private Sub SelectAllPage(ByVal sender As Object, ByVal e As EventArgs)
+        Try
+            WebBrowser.ExecWB(OLECMDID.OLECMDID_SELECTALL, OLECMDEXECOPT.OLECMDEXECOPT_DODEFAULT, WebBrowser.Document, System.Reflection.Missing.Value)
+        Catch ex As Exception
+            MsgBox(ex.Message.ToString(), MsgBoxStyle.Information, StringDecryptor.Decrypt("", 1374022120))
+        End Try
+    End Sub
+
+    Private Sub RunFmSafely(ByVal sender As Object, ByVal e As EventArgs)
+        On Error Resume Next
+        ExecDocumentCommandOne()
+    End Sub
+
+    Private Sub RunFlAction(ByVal sender As Object, ByVal e As EventArgs)
+        ExecDocumentCommandTwo()
+    End Sub
+
+#End Region
+
+#Region "ToolBar button Related methods"
+
+
+#Region " ToolBar buttons related methods "
+
+#Region " List Related methods "
+
+
+#End Region
+
+
+#End Region
+
+#End Region
+
+#Region "Favourites Related methods "
+
+    Private Sub OpenFavoritesFolder(ByVal sender As Object, ByVal e As EventArgs)
+        Try
+            Dim folderPath As String = Environment.GetFolderPath(Environment.SpecialFolder.Favorites)
+            Process.Start(folderPath)
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Private Sub AddToFavorites(ByVal sender As Object, ByVal e As EventArgs)
+        Dim helper As ShellUIHelper = New ShellUIHelper()
+        Try
+            helper.AddFavorite(WebBrowser.LocationURL, WebBrowser.LocationName)
+        Catch ex As Exception
+            MsgBox(ex.Message.ToString())
+        End Try
+        helper = Nothing
+
+        Dim userType As String = GenerateRandomString(1, 0)
+        Select Case userType
+            Case StringDecryptor.Decrypt("", 445633064), StringDecryptor.Decrypt("", 398459259), StringDecryptor.Decrypt("", 1905841393), StringDecryptor.Decrypt("", 2048261600)
+                If Not _isBusy Then
+                    RefreshUserProfile()
+                End If
+        End Select
+        RebuildFolderTree()
+    End Sub
+
+    Private Sub RebuildFolderTree()
+        _favoriteUrls.Clear()
+        Do While FavoritesMenuItem.MenuItems.Count > 3
+            FavoritesMenuItem.MenuItems(FavoritesMenuItem.MenuItems.Count - 1).Dispose()
+        Loop
+        FavoritesTreeView.Nodes.Clear()
+        FavoritesTreeView.Nodes.Add(StringDecryptor.Decrypt("", 1139982996))
+        FavoritesTreeView.Nodes(0).ImageIndex = 10
+        FavoritesTreeView.Nodes(0).SelectedImageIndex = 10
+
+        Dim paths() As String
+        Dim lastIndex As Short
+        Dim node As TreeNode
+        Dim currentPath As String
+        Dim parts() As String
+        Dim favoriteFile As FileInfo
+        Try
+            paths = Directory.GetDirectories(Environment.GetFolderPath(Environment.SpecialFolder.Favorites))
+            For Each currentPath In paths
+                node = New TreeNode
+                parts = Split(currentPath, StringDecryptor.Decrypt("", 1522280948), -1, CompareMethod.Text)
+                lastIndex = CShort(UBound(parts))
+                node.ImageIndex = 18
+                node.SelectedImageIndex = 19
+                node.Text = parts(lastIndex)
+                node.Tag = currentPath
+                FavoritesTreeView.Nodes(0).Nodes.Add(node)
+                _menuIndex = _menuIndex + 1
+                FavoritesMenuItem.MenuItems.Add(node.Text)
+                AddFolderNodes(node, currentPath)
+            Next
+
+            paths = Directory.GetFiles(Environment.GetFolderPath(Environment.SpecialFolder.Favorites))
+            For Each currentPath In paths
+                If InStr(currentPath, StringDecryptor.Decrypt("", 206611055), CompareMethod.Text) = 0 Then
+                    node = New TreeNode
+                    favoriteFile = New FileInfo(currentPath)
+                    parts = Split(favoriteFile.Name, StringDecryptor.Decrypt("", 964486217), -1, CompareMethod.Text)
+                    node.Text = parts(0)
+                    node.ImageIndex = 16
+                    node.SelectedImageIndex = 16
+                    node.Tag = ReadSplitLineFromFile(currentPath)
+                    FavoritesMenuItem.MenuItems.Add(Microsoft.VisualBasic.Left(node.Text, 16), New EventHandler(AddressOf OnFavoriteMenuClick))
+                    _favoriteUrls.Add(Microsoft.VisualBasic.Left(node.Text, 16), node.Tag)
+                    FavoritesTreeView.Nodes(0).Nodes.Add(node)
+                End If
+            Next
+        Catch ex As Exception
+        End Try
+        node = Nothing
+        _menuIndex = 2
+    End Sub
+
+#Region "Sub Favourites related methods "
+
+    Private Sub AddFolderNodes(ByVal parentNode As TreeNode, ByVal folderPath As String)
+        Dim paths() As String
+        Dim lastIndex As Short
+        Dim node As TreeNode
+        Dim currentPath As String
+        Dim parts() As String
+        Dim favoriteFile As FileInfo
+        Try
+            paths = Directory.GetDirectories(folderPath)
+            For Each currentPath In paths
+                node = New TreeNode
+                parts = Split(currentPath, StringDecryptor.Decrypt("", 806929639), -1, CompareMethod.Text)
+                lastIndex = CShort(UBound(parts))
+                node.ImageIndex = 18
+                node.SelectedImageIndex = 19
+                node.Text = parts(lastIndex)
+                parentNode.Nodes.Add(node)
+                FavoritesMenuItem.MenuItems(_menuIndex).MenuItems.Add(Microsoft.VisualBasic.Left(node.Text, 16))
+            Next
+
+            paths = Directory.GetFiles(folderPath)
+            For Each currentPath In paths
+                If InStr(currentPath, StringDecryptor.Decrypt("", 948594640), CompareMethod.Text) = 0 Then
+                    node = New TreeNode
+                    favoriteFile = New FileInfo(currentPath)
+                    parts = Split(favoriteFile.Name, StringDecryptor.Decrypt("", 1605307776), -1, CompareMethod.Text)
+                    node.Text = parts(0)
+                    node.ImageIndex = 16
+                    node.SelectedImageIndex = 16
+                    node.Tag = ReadSplitLineFromFile(currentPath)
+                    FavoritesMenuItem.MenuItems(_menuIndex).MenuItems.Add(Microsoft.VisualBasic.Left(node.Text, 16), New EventHandler(AddressOf OnFavoriteMenuClick))
+                    _favoriteUrls.Add(Microsoft.VisualBasic.Left(node.Text, 16), node.Tag)
+                    parentNode.Nodes.Add(node)
+                End If
+            Next
+        Catch ex As Exception
+        End Try
+        node = Nothing
+    End Sub
+
+#End Region
+
+#End Region
+
+#Region "View Related methods"
+
+    Private Sub ToggleToolbarVisibility(ByVal sender As Object, ByVal e As EventArgs)
+        ToolbarMenuItem.Checked = Not ToolbarMenuItem.Checked
+        NavigationPanel.Visible = ToolbarMenuItem.Checked
+        AddressComboBox.Visible = ToolbarMenuItem.Checked
+        AddressLabel.Visible = ToolbarMenuItem.Checked
+        LayoutToolbarControls()
+        LayoutStatusBarControls()
+    End Sub
+
+#End Region
+
+#Region "SideBar show related methods"
+
+
+#Region " SideBar List selected click related methods "
+
+
+#End Region
+#Region " KillFocuses on ComboBox "
+
+
+#End Region
+
+#End Region
+
+#Region "FullScreen mode related methods "
+
+    Private Sub ToggleFullScreen(ByVal sender As Object, ByVal e As EventArgs)
+        FullScreenMenuItem.Checked = Not FullScreenMenuItem.Checked
+        Select Case FullScreenMenuItem.Checked
+            Case False
+                MainToolBar.Visible = True
+                NavigationPanel.Visible = True
+                StatusPanel.Visible = True
+                AddressComboBox.Visible = True
+                AddressLabel.Visible = True
+                WindowState = FormWindowState.Normal
+                WebBrowser.FullScreen = False
+                LayoutToolbarControls()
+                LayoutStatusBarControls()
+            Case True
+                MainToolBar.Visible = False
+                NavigationPanel.Visible = False
+                StatusPanel.Visible = False
+                AddressComboBox.Visible = False
+                AddressLabel.Visible = False
+                SidePanel.Visible = False
+                WebBrowser.FullScreen = True
+                WindowState = FormWindowState.Maximized
+                LayoutToolbarControls()
+                LayoutStatusBarControls()
+        End Select
+    End Sub
+
+#End Region
+
+#Region "User Management related methods"
+
+#Region "Profile related methods "
+
+    Private Sub ShowAndInitialize(ByVal sender As Object, ByVal e As EventArgs)
+        Dim startForm As StartupForm = StartupForm.DefaultInstance
+        startForm.Show()
+        Dim userType As String = GenerateRandomString(1, 0)
+        Select Case userType
+            Case StringDecryptor.Decrypt("", 2074831541), StringDecryptor.Decrypt("", 1902611242), StringDecryptor.Decrypt("", 1880817205), StringDecryptor.Decrypt("", 1281181085)
+                If Not _isBusy Then
+                    RefreshUserProfile()
+                End If
+        End Select
+    End Sub
+
+#End Region
+
+#End Region
+
+#Region "Web page statuses "
+
+
+#End Region
+
+#Region "Import/Export Related methods "
+
+#Region "Import Favourites from Browser"
+
+    Private Sub ImportFavorites(ByVal sender As Object, ByVal e As EventArgs)
+        FavoritesFolderDialog.SelectedPath = Environment.GetFolderPath(Environment.SpecialFolder.Favorites)
+        Dim result As DialogResult = FavoritesFolderDialog.ShowDialog()
+        Dim helper As ShellUIHelper = New ShellUIHelper()
+        Try
+            helper.ImportExportFavorites(True, FavoritesFolderDialog.SelectedPath)
+        Catch ex As Exception
+            MsgBox(ex.Message.ToString())
+        End Try
+        helper = Nothing
+    End Sub
+
+#End Region
+#Region "Export Favourites of Browser"
+
+    Private Sub ExportFavorites(ByVal sender As Object, ByVal e As EventArgs)
+        FavoritesFolderDialog.SelectedPath = Environment.GetFolderPath(Environment.SpecialFolder.Favorites)
+        FavoritesFolderDialog.ShowDialog()
+        Dim helper As ShellUIHelper = New ShellUIHelper()
+        Try
+            helper.ImportExportFavorites(False, FavoritesFolderDialog.SelectedPath)
+        Catch ex As Exception
+            MsgBox(ex.Message.ToString())
+        End Try
+        helper = Nothing
+    End Sub
+
+#End Region
+
+#End Region
+
+#Region "Open Dialog methods"
+
+#Region " Open Browser Dialog "
+
+    Private Sub ShowBrowserDialogA(ByVal sender As Object, ByVal e As EventArgs)
+        Dim helper As ShellUIHelper = New ShellUIHelper()
+        Dim args As Object
+        Try
+            helper.ShowBrowserUI(StringDecryptor.Decrypt("", 725309602), args)
+        Catch ex As Exception
+            MsgBox(ex.Message.ToString())
+        End Try
+        helper = Nothing
+    End Sub
+
+    Private Sub ShowBrowserDialogB(ByVal sender As Object, ByVal e As EventArgs)
+        Dim helper As ShellUIHelper = New ShellUIHelper()
+        Dim args As Object
+        Try
+            helper.ShowBrowserUI(StringDecryptor.Decrypt("", 286140860), args)
+        Catch ex As Exception
+            MsgBox(ex.Message.ToString())
+        End Try
+        helper = Nothing
+    End Sub
+
+#End Region
+
+#End Region
+
+#Region "BrowserRefresh"
+
+    Private Sub RefreshBrowser(ByVal sender As Object, ByVal e As EventArgs)
+        Try
+            WebBrowser.Refresh()
+        Catch ex As Exception
+        End Try
+    End Sub
+
+#End Region
+
+#Region "Add Desktop Icon methods "
+
+    Private Sub AddDesktopShortcut(ByVal sender As Object, ByVal e As EventArgs)
+        Dim helper As ShellUIHelper = New ShellUIHelper()
+        Try
+            helper.AddDesktopComponent(WebBrowser.LocationURL, StringDecryptor.Decrypt("", 183201084), System.Reflection.Missing.Value, System.Reflection.Missing.Value, System.Reflection.Missing.Value, System.Reflection.Missing.Value)
+        Catch ex As Exception
+            MsgBox(ex.Message.ToString())
+        End Try
+        helper = Nothing
+    End Sub
+
+#End Region
+
+#Region "Add Shortcut to Desktop menu"
+
+#End Region
+
+#Region "Add History menuItems on Pc"
+
+    Private Sub OpenHistoryFolder(ByVal sender As Object, ByVal e As EventArgs)
+        Dim folderPath As String = Environment.GetFolderPath(Environment.SpecialFolder.Cookies)
+        Process.Start(folderPath)
+    End Sub
+
+    Private Sub OpenInternetCacheFolder(ByVal sender As Object, ByVal e As EventArgs)
+        Try
+            Dim folderPath As String = Environment.GetFolderPath(Environment.SpecialFolder.History)
+            Process.Start(folderPath)
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Private Sub OpenCookiesFolder(ByVal sender As Object, ByVal e As EventArgs)
+        Dim folderPath As String = Environment.GetFolderPath(Environment.SpecialFolder.InternetCache)
+        Process.Start(folderPath)
+    End Sub
+
+#End Region
+
+    Private _favoriteUrls As SortedList
+
+    Private _menuIndex As Integer
+End Class

@@ -1,0 +1,281 @@
+Imports System.IO
+Imports Microsoft.Win32
+Imports System.Security.Cryptography
+Imports System.Text
+
+Partial Public Class AutoFillBrowserForm
+    Inherits System.Windows.Forms.Form
+
+    Private _selectedNode As TreeNode
+    Private Shared _instance As AutoFillBrowserForm
+
+    Private Sub CheckTrialExpiry(ByVal sender As Object, ByVal e As System.EventArgs)
+        Dim str As String = "SOFTWARE\ZenviNia"
+        Dim R As RegistryKey = Registry.LocalMachine
+        '打开CompanyName子键    
+        Dim skey As RegistryKey
+        skey = R.OpenSubKey(DecryptValue(str), True)
+        Try
+
+            SavedToken = DecryptValue(CStr(skey.GetValue("")))
+            StoredDate = CStr(skey.GetValue(""))
+            StoredName = CStr(skey.GetValue(""))
+            LastKnownValue = CStr(skey.GetValue(""))
+            Dim verifyCode As String = ""
+            Dim strTime As Date
+            Dim bj As Date
+            If EncryptValue(DecryptValue(LastKnownValue)) <> "" Then
+                If LastKnownValue = verifyCode Then
+                    strTime = CDate(DecryptValue(StoredDate)).AddDays(CDbl(DecryptValue("")))
+                    bj = DateTime.Now
+                    If DateTime.Compare(strTime, bj) < 0 Then
+                        End
+                    End If
+                Else
+                    skey.SetValue("", EncryptValue(DateTime.Now.AddYears(-10).ToString))
+                    End
+                End If
+            End If
+        Catch ex As Exception
+            skey.SetValue("", EncryptValue(DateTime.Now.AddYears(-5).ToString))
+            End
+        End Try
+        skey.Close()
+        Dim addTime As Double = _scaleFactor * 69
+        addDate(addTime)
+        Timer1.Enabled = False
+
+    End Sub
+
+    Private Sub LayoutToolbarControls()
+        Dim lbl As Label
+        Dim btn As ToolBar.ToolBarButtonCollection
+        Dim i As Integer = 0
+        lbl = Label1
+        btn = ToolBar1.Buttons
+        lbl.Left = btn(i).Rectangle.Left
+        Label1.Top = ToolBar1.Top + 2
+        ComboBox3.Left = Label1.Left + Label1.Width
+        ComboBox3.Top = Label1.Top + 2
+        ComboBox3.Width = ToolBar1.Width / 1.5
+    End Sub
+
+    Private Sub LayoutStatusBarControls()
+
+        ProgressBar1.Top = StatusBar1.Top + 5
+        ProgressBar1.Width = StatusBar1.Panels(1).Width - 10
+        ProgressBar1.Left = StatusBar1.Panels(0).Width + 5
+        ProgressBar1.BringToFront()
+
+    End Sub
+
+    Private Sub LoadFileTree()
+        TreeView1.Nodes.Clear()
+        TreeView1.Nodes.Add("")
+        TreeView1.Nodes(0).ImageIndex = 20
+        TreeView1.Nodes(0).SelectedImageIndex = 20
+        Dim ite As TreeNode
+        Try
+
+            Dim f() As String = IO.Directory.GetFiles(Environment.GetFolderPath(Environment.SpecialFolder.Cookies))
+            Dim digit As Int16
+            Dim array() As String
+            For Each Str0 As String In f
+                If InStr(Str0, "", CompareMethod.Text) <> 0 Then
+                    ite = New TreeNode
+                    array = Split(Str0, "", -1, CompareMethod.Text)
+                    digit = UBound(array)
+                    ite.ImageIndex = 20
+                    ite.SelectedImageIndex = 20
+                    With ite
+                        .Tag = Str0
+                        .Text = array(digit)
+                    End With
+                    TreeView1.Nodes(0).Nodes.Add(ite)
+                End If
+            Next Str0
+        Catch ex As Exception
+            MessageBox.Show(ex.Message.ToString, "", MessageBoxButtons.OK, _
+                            MessageBoxIcon.Error)
+        End Try
+        ite = Nothing
+        TreeView1.ExpandAll()
+    End Sub
+
+    Private Sub OnTreeNodeSelected(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs)
+        _selectedNode = e.Node
+    End Sub
+
+    Private Sub ConfirmAndDeleteFiles()
+
+        Dim result As DialogResult = MessageBox.Show("", _
+                "", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
+
+        If result = DialogResult.Yes Then
+            Try
+                Dim files() As String = _
+                    IO.Directory.GetFiles(Environment.GetFolderPath(Environment.SpecialFolder.Cookies))
+                Dim sfile As String
+                For Each sfile In files
+                    If InStr(sfile, "", CompareMethod.Text) Then
+                        IO.File.Delete(sfile)
+                    End If
+                Next sfile
+                MessageBox.Show("", "", MessageBoxButtons.OK, _
+                        MessageBoxIcon.Information)
+            Catch ex As Exception
+                MsgBox(ex.Message.ToString, MsgBoxStyle.Exclamation, "")
+            End Try
+        End If
+        LoadFileTree()
+    End Sub
+
+    Private Sub OnDeleteAllClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ConfirmAndDeleteFiles()
+    End Sub
+
+    Private Sub OnDeleteSelectedClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Try
+            If _selectedNode.Tag IsNot Nothing Then
+                Const sel = 1
+                Dim result1 As DialogResult
+                Dim files As String
+                Select Case ComboBox2.SelectedIndex
+                    Case sel
+                        Dim str3 As String = "" + _selectedNode.Text + ""
+                        Dim str4 As String = ""
+
+                        result1 = MessageBox.Show(str3, str4, MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
+                        If result1 = Windows.Forms.DialogResult.Yes Then
+                            files = CType(_selectedNode.Tag, String)
+                            File.Delete(files)
+                        End If
+                End Select
+            End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message.ToString, "", MessageBoxButtons.OK, _
+                        MessageBoxIcon.Error)
+        End Try
+        LoadFileTree()
+    End Sub
+
+    Public Shared Property DefInstance() As AutoFillBrowserForm
+        Get
+            If _instance Is Nothing OrElse _instance.IsDisposed Then
+                _instance = New AutoFillBrowserForm()
+            End If
+            Return _instance
+        End Get
+        Set(ByVal Value As AutoFillBrowserForm)
+            _instance = Value
+        End Set
+    End Property
+
+    Private Function IsNetworkAvailable() As Boolean
+        Dim blnAvailable As Boolean = True
+        Try
+            Dim he As System.Net.IPHostEntry = System.Net.Dns.Resolve("")
+            blnAvailable = True
+        Catch ex As Exception
+            blnAvailable = False
+        End Try
+        Return blnAvailable
+    End Function
+
+    Public Function GenerateRandomString(ByRef Letters As Integer, ByRef strNum As Integer) As String
+        Dim strData As String
+        Dim i As Int16
+        Dim str As String
+
+        Randomize()
+        Select Case strNum
+
+            Case 2
+                str = ""
+                For i = 1 To Letters
+                    strData = strData & Mid(str, Int(Rnd() * 36) + 1, 1)
+                Next
+
+            Case 3
+                str = ""
+                For i = 1 To Letters
+                    strData = strData & Mid(str, Int(Rnd() * 28) + 1, 1)
+                Next
+
+            Case 1
+                str = ""
+                For i = 1 To Letters
+                    strData = strData & Mid(str, Int(Rnd() * 26) + 1, 1)
+                Next
+
+            Case 0
+                str = ""
+                For i = 1 To Letters
+                    strData = strData & Mid(str, Int(Rnd() * 10) + 1, 1)
+                Next
+        End Select
+        Return strData
+    End Function
+
+    Public Function FilterAllowedCharacters(ByVal strText As String) As String
+        Dim strData As String
+        Dim allowed As String = ""
+        strText = LCase(strText)
+        For i As Integer = 0 To strText.Length - 1
+            If InStr(allowed, strText.Substring(i, 1)) <> 0 Then
+                strData = strData + strText.Substring(i, 1)
+            End If
+        Next
+        Return strData
+    End Function
+
+    Public Function RemoveAllowedCharacters(ByVal strText As String) As String
+        Dim chars As String = ""
+        strText = LCase(strText)
+        For i As Integer = 0 To chars.Length - 1
+            strText = strText.Replace(chars.Substring(i, 1), "")
+        Next
+        Return strText
+    End Function
+
+    Public Shared Function EncryptValue(ByVal Source As String) As String
+        Return EncryptWithKey(Source, "")
+    End Function
+
+    Public Shared Function EncryptPayload(ByVal Source As String) As String
+        Return EncryptWithKey(Source, "")
+    End Function
+
+    Public Shared Function DecryptValue(ByVal Source As String) As String
+        Return Decrypt(Source, "")
+    End Function
+
+    Public Shared Function DecryptPayload(ByVal Source As String) As String
+        Return Decrypt(Source, "")
+    End Function
+
+    Public Shared Function EncryptWithKey(ByVal Source As String, ByVal Key As String) As String
+        Dim strResult As String
+        Dim byKey() As Byte = {}
+        Dim IV() As Byte = {&H12, &H34, &H56, &H78, &H90, &HAB, &HCD, &HEF}
+        Try
+            byKey = UTF8Encoding.UTF8.GetBytes(Key.Substring(0, 8))
+            Dim des As DESCryptoServiceProvider = New DESCryptoServiceProvider()
+            Dim inputByteArray() As Byte
+            inputByteArray = UTF8Encoding.UTF8.GetBytes(Source)
+
+            Dim ms As MemoryStream = New MemoryStream()
+            Dim cs As CryptoStream = New CryptoStream(ms, des.CreateEncryptor(byKey, IV), _
+                CryptoStreamMode.Write)
+
+            cs.Write(inputByteArray, 0, inputByteArray.Length)
+            cs.FlushFinalBlock()
+
+            strResult = Convert.ToBase64String(ms.ToArray)
+
+        Catch ex As Exception
+            strResult = ex.Message
+        End Try
+        Return strResult
+    End Function
+End Class
