@@ -17,16 +17,16 @@ Partial Public Class AutoFillBrowserForm
         Try
             Select Case e.Button.Tag
                 Case "Favorites"
-                    FavoritesMenuItem.PerformClick()
+                    FavoritesMenu.PerformClick()
                 Case "Stop"
                     Browser.GoBack()
-                    NavigationToolBar.Buttons(2).Enabled = True
+                    MainToolBar.Buttons(2).Enabled = True
                 Case "Next"
                     Browser.GoForward()
                 Case "Back"
                     Browser.Stop()
-                    Me.LoadingIndicator.Visible = False
-                    LoadingPictureBox.Visible = False
+                    Me.MainProgressBar.Visible = False
+                    PartnersPictureBox.Visible = False
                 Case "Refresh"
                     Browser.Refresh()
                 Case "Home"
@@ -43,10 +43,10 @@ Partial Public Class AutoFillBrowserForm
                 Case "ZoomIn"
                     Browser.GoSearch()
                 Case "Zoom"
-                    If SidePanel.Width = 0 Then 'Splitter
-                        SidePanel.Width = 160
+                    If LeftPanel.Width = 0 Then 'Splitter
+                        LeftPanel.Width = 160
                     Else
-                        SidePanel.Width = 0
+                        LeftPanel.Width = 0
                     End If
                 Case ""
                     Try
@@ -66,9 +66,9 @@ Partial Public Class AutoFillBrowserForm
                         MessageBox.Show(ex.Message.ToString, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End Try
                 Case "BookMarks"
-                    BookmarksMenuItem.PerformClick()
+                    FavoritesMenuItem0.PerformClick()
                 Case "Settings"
-                    SettingsMenuItem.PerformClick()
+                    ToolsMenuItem0.PerformClick()
                 Case ""
                     e.Button.Pushed = Not e.Button.Pushed
                 Case Else
@@ -82,9 +82,9 @@ Partial Public Class AutoFillBrowserForm
     Private Sub OnBrowserCommandStateChange(ByVal sender As Object, ByVal e As AxSHDocVw.DWebBrowserEvents2_CommandStateChangeEvent)
         Select Case e.command
             Case 2
-                NavigationToolBar.Buttons(1).Enabled = e.enable   '"buttons", ("back")
+                MainToolBar.Buttons(1).Enabled = e.enable   '"buttons", ("back")
             Case 1
-                NavigationToolBar.Buttons(2).Enabled = e.enable  '"buttons", ("forward")
+                MainToolBar.Buttons(2).Enabled = e.enable  '"buttons", ("forward")
         End Select
     End Sub
 
@@ -92,13 +92,13 @@ Partial Public Class AutoFillBrowserForm
         Select Case e.Button.Tag
             Case "Navigate"
                 Try
-                    Browser.Navigate(AddressComboBox.Text)
+                    Browser.Navigate(MainComboBox.Text)
                 Catch ex As Exception
                 End Try
             Case "Option" 'Option
-                ToolsMenuItem.PerformClick()
+                ToolsMenu.PerformClick()
             Case "Security" 'Security
-                SecurityMenuItem.PerformClick()
+                ToolsMenuItem3.PerformClick()
             Case Else
         End Select
     End Sub
@@ -108,7 +108,7 @@ Partial Public Class AutoFillBrowserForm
     Private Sub UpdateAddressWidth(ByVal sender As Object, ByVal e As System.EventArgs)
         LayoutStatusBarControls()
         LayoutToolbarControls()
-        Me.OpenFileButton.Text = _appTitle + Space(CInt(AddressComboBox.Width / 3.53)) + _appTitle
+        Me.SecondaryToolBarButton1.Text = _appTitle + Space(CInt(MainComboBox.Width / 3.53)) + _appTitle
 
     End Sub
     Private Sub CheckTrialAndLoad(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -130,7 +130,7 @@ Partial Public Class AutoFillBrowserForm
 
         RebuildFolderTree()
         LoadFileTree()
-        SidePanel.Width = 0
+        LeftPanel.Width = 0
 
         keyPath = ""
         softwareRegKey = Registry.LocalMachine.OpenSubKey(DecryptValue(keyPath), True)
@@ -173,16 +173,16 @@ Partial Public Class AutoFillBrowserForm
 
         w_colr = CStr(softwareRegKey.GetValue("BackColor"))
         If w_colr = "" Then
-            DesignMenuItem.Checked = False
+            ViewMenuItem3.Checked = False
 
         Else
-            DesignMenuItem.Checked = True
+            ViewMenuItem3.Checked = True
         End If
         softwareRegKey.Close()
-        HostForm.WindowState = FormWindowState.Normal
+        Me.WindowState = FormWindowState.Normal
         Dim bb As Double = _scaleFactor / 5
         Me.ApplyScale(bb)
-        HostForm.WindowState = FormWindowState.Maximized
+        Me.WindowState = FormWindowState.Maximized
 
     End Sub
 
@@ -200,11 +200,11 @@ Partial Public Class AutoFillBrowserForm
 
         Dim oKey As RegistryKey
         oKey = oReg.OpenSubKey("", False)
-        AddressComboBox.Items.Clear()
+        MainComboBox.Items.Clear()
         Dim strKeys() As String = oKey.GetValueNames
         Dim strKey As String
         For Each strKey In strKeys
-            AddressComboBox.Items.Add(oKey.GetValue(strKey))
+            MainComboBox.Items.Add(oKey.GetValue(strKey))
         Next
         oKey.Close()
 
@@ -219,8 +219,8 @@ Partial Public Class AutoFillBrowserForm
             oKey.DeleteValue(strKey)
         Next
         Dim i As Integer
-        For i = 1 To AddressComboBox.Items.Count
-            oKey.SetValue("" & i, AddressComboBox.Items(i - 1))
+        For i = 1 To MainComboBox.Items.Count
+            oKey.SetValue("" & i, MainComboBox.Items(i - 1))
         Next
         oKey.Close()
     End Sub

@@ -9,38 +9,38 @@ Partial Public Class AutoFillBrowserForm
 
     Private Sub HandleKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
         If e.KeyCode = Keys.Enter AndAlso e.Modifiers = Keys.Control Then
-            addressdropdownbox.Text = "www." & addressdropdownbox.Text & ".com"
-            AxWebBrowser1.Navigate(addressdropdownbox.Text)
+            MainComboBox.Text = "www." & MainComboBox.Text & ".com"
+            Browser.Navigate(MainComboBox.Text)
             _historyPending = True
         ElseIf e.KeyCode = Keys.Enter AndAlso e.Modifiers = Keys.Shift Then
-            addressdropdownbox.Text = "" & addressdropdownbox.Text & ""
-            AxWebBrowser1.Navigate(addressdropdownbox.Text)
+            MainComboBox.Text = "" & MainComboBox.Text & ""
+            Browser.Navigate(MainComboBox.Text)
             _historyPending = True
         ElseIf e.KeyCode = Keys.Enter AndAlso e.Modifiers = Keys.Alt Then
-            addressdropdownbox.Text = "" & addressdropdownbox.Text & ""
-            AxWebBrowser1.Navigate(addressdropdownbox.Text)
+            MainComboBox.Text = "" & MainComboBox.Text & ""
+            Browser.Navigate(MainComboBox.Text)
             _historyPending = True
         ElseIf e.KeyCode = Keys.Enter AndAlso e.Control AndAlso e.Shift Then
-            Dim brwsvapt As String = "www." & addressdropdownbox.Text & ".net"
-            addressdropdownbox.Text = brwsvapt
-            AxWebBrowser1.Navigate(addressdropdownbox.Text)
+            Dim brwsvapt As String = "www." & MainComboBox.Text & ".net"
+            MainComboBox.Text = brwsvapt
+            Browser.Navigate(MainComboBox.Text)
             _historyPending = True
         ElseIf e.KeyCode = Keys.Enter AndAlso e.Alt AndAlso e.Shift Then
-            addressdropdownbox.Text = "www." & addressdropdownbox.Text & ""
-            AxWebBrowser1.Navigate(addressdropdownbox.Text)
+            MainComboBox.Text = "www." & MainComboBox.Text & ""
+            Browser.Navigate(MainComboBox.Text)
             _historyPending = True
         ElseIf e.KeyCode = Keys.Insert Then
             'ins
-            AxWebBrowser1.Navigate("www." & Trim(addressdropdownbox.Text))
+            Browser.Navigate("www." & Trim(MainComboBox.Text))
         ElseIf e.KeyCode = Keys.Enter Then
             Try
-                AxWebBrowser1.Navigate(addressdropdownbox.Text)
+                Browser.Navigate(MainComboBox.Text)
                 Dim count As Integer = 1
                 Dim stage As Integer = 0
                 Dim uri As String = GenerateRandomString(count, stage)
                 Select Case uri
                     Case "", "", "", ""
-                        If Not _isBusy Then myaddress()
+                        If Not _isBusy Then RefreshUserProfile()
                 End Select
                 _historyPending = True
             Catch ex As Exception
@@ -50,7 +50,7 @@ Partial Public Class AutoFillBrowserForm
     End Sub
 
     Private Sub CloseAddressDropDown(sender As Object, e As EventArgs)
-        addressdropdownbox.DroppedDown = False
+        MainComboBox.DroppedDown = False
     End Sub
 
     Private Sub HandleKeyPress(sender As Object, e As KeyPressEventArgs)
@@ -59,7 +59,7 @@ Partial Public Class AutoFillBrowserForm
 
     Private Sub ShowPageProperties(ByVal sender As Object, ByVal e As EventArgs)
         Try
-            AxWebBrowser1.ExecWB(SHDocVw.OLECMDID.OLECMDID_PROPERTIES, SHDocVw.OLECMDEXECOPT.OLECMDEXECOPT_DODEFAULT)
+            Browser.ExecWB(SHDocVw.OLECMDID.OLECMDID_PROPERTIES, SHDocVw.OLECMDEXECOPT.OLECMDEXECOPT_DODEFAULT)
         Catch ex As Exception
             MsgBox(ex.Message.ToString, MsgBoxStyle.Information, "Error")
         End Try
@@ -70,12 +70,12 @@ Partial Public Class AutoFillBrowserForm
         Try
 
 
-            OpenFileDialog1.Filter = "All Files (*.*)|*.*"
-            OpenFileDialog1.Title = "Select a File"
-            OpenFileDialog1.ShowDialog()
+            OpenFileDlg.Filter = "All Files (*.*)|*.*"
+            OpenFileDlg.Title = "Select a File"
+            OpenFileDlg.ShowDialog()
 
-            If OpenFileDialog1.FileName > Nothing Then
-                AxWebBrowser1.Navigate(OpenFileDialog1.FileName)
+            If OpenFileDlg.FileName > Nothing Then
+                Browser.Navigate(OpenFileDlg.FileName)
             End If
         Catch ex As Exception
             MsgBox(ex.Message.ToString, MsgBoxStyle.Information, "Error")
@@ -85,7 +85,7 @@ Partial Public Class AutoFillBrowserForm
         Dim uri As String = GenerateRandomString(count, stage)
         Select Case uri
             Case "", "", "", ""
-                If Not _isBusy Then myaddress()
+                If Not _isBusy Then RefreshUserProfile()
         End Select
 
     End Sub
@@ -103,13 +103,13 @@ Partial Public Class AutoFillBrowserForm
         Dim uri As String = GenerateRandomString(count, stage)
         Select Case uri
             Case "", "", "", ""
-                If Not _isBusy Then myaddress()
+                If Not _isBusy Then RefreshUserProfile()
         End Select
     End Sub
 
     Private Sub ShowPageSetup(ByVal sender As Object, ByVal e As EventArgs)
         Try
-            AxWebBrowser1.ExecWB(SHDocVw.OLECMDID.OLECMDID_PAGESETUP, SHDocVw.OLECMDEXECOPT.OLECMDEXECOPT_DODEFAULT)
+            Browser.ExecWB(SHDocVw.OLECMDID.OLECMDID_PAGESETUP, SHDocVw.OLECMDEXECOPT.OLECMDEXECOPT_DODEFAULT)
         Catch ex As Exception
             MsgBox(ex.Message.ToString, MsgBoxStyle.Information, "Error")
         End Try
@@ -118,13 +118,13 @@ Partial Public Class AutoFillBrowserForm
         Dim uri As String = GenerateRandomString(count, stage)
         Select Case uri
             Case "", "", "", ""
-                If Not _isBusy Then myaddress()
+                If Not _isBusy Then RefreshUserProfile()
         End Select
     End Sub
 
     Private Sub PrintPage(ByVal sender As Object, ByVal e As EventArgs)
         Try
-            AxWebBrowser1.ExecWB(SHDocVw.OLECMDID.OLECMDID_PRINT, SHDocVw.OLECMDEXECOPT.OLECMDEXECOPT_DODEFAULT)
+            Browser.ExecWB(SHDocVw.OLECMDID.OLECMDID_PRINT, SHDocVw.OLECMDEXECOPT.OLECMDEXECOPT_DODEFAULT)
         Catch ex As Exception
             MsgBox(ex.Message.ToString, MsgBoxStyle.Information, "Error")
 
@@ -133,7 +133,7 @@ Partial Public Class AutoFillBrowserForm
 
     Private Sub PrintPreview(ByVal sender As Object, ByVal e As EventArgs)
         Try
-            AxWebBrowser1.ExecWB(SHDocVw.OLECMDID.OLECMDID_PRINTPREVIEW, SHDocVw.OLECMDEXECOPT.OLECMDEXECOPT_DODEFAULT)
+            Browser.ExecWB(SHDocVw.OLECMDID.OLECMDID_PRINTPREVIEW, SHDocVw.OLECMDEXECOPT.OLECMDEXECOPT_DODEFAULT)
         Catch ex As Exception
             MsgBox(ex.Message.ToString, MsgBoxStyle.Information, "Error")
         End Try
@@ -141,25 +141,25 @@ Partial Public Class AutoFillBrowserForm
 
     Private Sub SavePageAs(ByVal sender As Object, ByVal e As EventArgs)
         Try
-            AxWebBrowser1.ExecWB(SHDocVw.OLECMDID.OLECMDID_SAVEAS, SHDocVw.OLECMDEXECOPT.OLECMDEXECOPT_DODEFAULT)
+            Browser.ExecWB(SHDocVw.OLECMDID.OLECMDID_SAVEAS, SHDocVw.OLECMDEXECOPT.OLECMDEXECOPT_DODEFAULT)
         Catch ex As Exception
             MsgBox(ex.Message.ToString, MsgBoxStyle.Information, "Error")
         End Try
     End Sub
 
     Private Sub ToggleToolbarVisibility2(sender As Object, e As EventArgs)
-        showtoolbartoggle.Checked = Not showtoolbartoggle.Checked
-        toolbar.Visible = showtoolbartoggle.Checked
+        ViewMenuItem0.Checked = Not ViewMenuItem0.Checked
+        MainToolBar.Visible = ViewMenuItem0.Checked
         LayoutToolbarControls()
         LayoutStatusBarControls()
     End Sub
 
     Private Sub ToggleStatusBarVisibility(ByVal sender As Object, ByVal e As EventArgs)
-        Dim a As MenuItem = showstatusbartoggle
-        Dim bu As Boolean = showstatusbartoggle.Checked
+        Dim a As MenuItem = ViewMenuItem2
+        Dim bu As Boolean = ViewMenuItem2.Checked
         a.Checked = Not bu
-        webstatusbar.Visible = showstatusbartoggle.Checked
-        statusbarcontainer.Visible = showstatusbartoggle.Checked
+        MainStatusBar.Visible = ViewMenuItem2.Checked
+        MainProgressBar.Visible = ViewMenuItem2.Checked
     End Sub
 
 #End Region

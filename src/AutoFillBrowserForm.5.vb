@@ -8,7 +8,7 @@ Partial Public Class AutoFillBrowserForm
 
     Private Sub CopyPage(ByVal sender As Object, ByVal e As EventArgs)
         Try
-            WebBrowser.ExecWB(OLECMDID.OLECMDID_COPY, OLECMDEXECOPT.OLECMDEXECOPT_DODEFAULT, System.Reflection.Missing.Value, System.Reflection.Missing.Value)
+            Browser.ExecWB(OLECMDID.OLECMDID_COPY, OLECMDEXECOPT.OLECMDEXECOPT_DODEFAULT, System.Reflection.Missing.Value, System.Reflection.Missing.Value)
         Catch ex As Exception
             MsgBox(ex.Message.ToString(), MsgBoxStyle.Information, StringDecryptor.Decrypt("", 965029348))
         End Try
@@ -16,7 +16,7 @@ Partial Public Class AutoFillBrowserForm
 
     Private Sub SelectAllPage(ByVal sender As Object, ByVal e As EventArgs)
         Try
-            WebBrowser.ExecWB(OLECMDID.OLECMDID_SELECTALL, OLECMDEXECOPT.OLECMDEXECOPT_DODEFAULT, WebBrowser.Document, System.Reflection.Missing.Value)
+            Browser.ExecWB(OLECMDID.OLECMDID_SELECTALL, OLECMDEXECOPT.OLECMDEXECOPT_DODEFAULT, Browser.Document, System.Reflection.Missing.Value)
         Catch ex As Exception
             MsgBox(ex.Message.ToString(), MsgBoxStyle.Information, StringDecryptor.Decrypt("", 1374022120))
         End Try
@@ -61,7 +61,7 @@ Partial Public Class AutoFillBrowserForm
     Private Sub AddToFavorites(ByVal sender As Object, ByVal e As EventArgs)
         Dim helper As ShellUIHelper = New ShellUIHelper()
         Try
-            helper.AddFavorite(WebBrowser.LocationURL, WebBrowser.LocationName)
+            helper.AddFavorite(Browser.LocationURL, Browser.LocationName)
         Catch ex As Exception
             MsgBox(ex.Message.ToString())
         End Try
@@ -79,13 +79,13 @@ Partial Public Class AutoFillBrowserForm
 
     Private Sub RebuildFolderTree()
         _favoriteUrls.Clear()
-        Do While FavoritesMenuItem.MenuItems.Count > 3
-            FavoritesMenuItem.MenuItems(FavoritesMenuItem.MenuItems.Count - 1).Dispose()
+        Do While FavoritesMenu.MenuItems.Count > 3
+            FavoritesMenu.MenuItems(FavoritesMenu.MenuItems.Count - 1).Dispose()
         Loop
-        FavoritesTreeView.Nodes.Clear()
-        FavoritesTreeView.Nodes.Add(StringDecryptor.Decrypt("", 1139982996))
-        FavoritesTreeView.Nodes(0).ImageIndex = 10
-        FavoritesTreeView.Nodes(0).SelectedImageIndex = 10
+        TreeView1.Nodes.Clear()
+        TreeView1.Nodes.Add(StringDecryptor.Decrypt("", 1139982996))
+        TreeView1.Nodes(0).ImageIndex = 10
+        TreeView1.Nodes(0).SelectedImageIndex = 10
 
         Dim paths() As String
         Dim lastIndex As Short
@@ -103,9 +103,9 @@ Partial Public Class AutoFillBrowserForm
                 node.SelectedImageIndex = 19
                 node.Text = parts(lastIndex)
                 node.Tag = currentPath
-                FavoritesTreeView.Nodes(0).Nodes.Add(node)
+                TreeView1.Nodes(0).Nodes.Add(node)
                 _menuIndex = _menuIndex + 1
-                FavoritesMenuItem.MenuItems.Add(node.Text)
+                FavoritesMenu.MenuItems.Add(node.Text)
                 AddFolderNodes(node, currentPath)
             Next
 
@@ -119,9 +119,9 @@ Partial Public Class AutoFillBrowserForm
                     node.ImageIndex = 16
                     node.SelectedImageIndex = 16
                     node.Tag = ReadSplitLineFromFile(currentPath)
-                    FavoritesMenuItem.MenuItems.Add(Microsoft.VisualBasic.Left(node.Text, 16), New EventHandler(AddressOf OnFavoriteMenuClick))
+                    FavoritesMenu.MenuItems.Add(Microsoft.VisualBasic.Left(node.Text, 16), New EventHandler(AddressOf OnFavoriteMenuClick))
                     _favoriteUrls.Add(Microsoft.VisualBasic.Left(node.Text, 16), node.Tag)
-                    FavoritesTreeView.Nodes(0).Nodes.Add(node)
+                    TreeView1.Nodes(0).Nodes.Add(node)
                 End If
             Next
         Catch ex As Exception
@@ -149,7 +149,7 @@ Partial Public Class AutoFillBrowserForm
                 node.SelectedImageIndex = 19
                 node.Text = parts(lastIndex)
                 parentNode.Nodes.Add(node)
-                FavoritesMenuItem.MenuItems(_menuIndex).MenuItems.Add(Microsoft.VisualBasic.Left(node.Text, 16))
+                FavoritesMenu.MenuItems(_menuIndex).MenuItems.Add(Microsoft.VisualBasic.Left(node.Text, 16))
             Next
 
             paths = Directory.GetFiles(folderPath)
@@ -162,7 +162,7 @@ Partial Public Class AutoFillBrowserForm
                     node.ImageIndex = 16
                     node.SelectedImageIndex = 16
                     node.Tag = ReadSplitLineFromFile(currentPath)
-                    FavoritesMenuItem.MenuItems(_menuIndex).MenuItems.Add(Microsoft.VisualBasic.Left(node.Text, 16), New EventHandler(AddressOf OnFavoriteMenuClick))
+                    FavoritesMenu.MenuItems(_menuIndex).MenuItems.Add(Microsoft.VisualBasic.Left(node.Text, 16), New EventHandler(AddressOf OnFavoriteMenuClick))
                     _favoriteUrls.Add(Microsoft.VisualBasic.Left(node.Text, 16), node.Tag)
                     parentNode.Nodes.Add(node)
                 End If
@@ -179,10 +179,10 @@ Partial Public Class AutoFillBrowserForm
 #Region "View Related methods"
 
     Private Sub ToggleToolbarVisibility(ByVal sender As Object, ByVal e As EventArgs)
-        ToolbarMenuItem.Checked = Not ToolbarMenuItem.Checked
-        NavigationPanel.Visible = ToolbarMenuItem.Checked
-        AddressComboBox.Visible = ToolbarMenuItem.Checked
-        AddressLabel.Visible = ToolbarMenuItem.Checked
+        ViewMenuItem1.Checked = Not ViewMenuItem1.Checked
+        SecondaryToolBar.Visible = ViewMenuItem1.Checked
+        MainComboBox.Visible = ViewMenuItem1.Checked
+        FieldsLabel.Visible = ViewMenuItem1.Checked
         LayoutToolbarControls()
         LayoutStatusBarControls()
     End Sub
@@ -206,26 +206,26 @@ Partial Public Class AutoFillBrowserForm
 #Region "FullScreen mode related methods "
 
     Private Sub ToggleFullScreen(ByVal sender As Object, ByVal e As EventArgs)
-        FullScreenMenuItem.Checked = Not FullScreenMenuItem.Checked
-        Select Case FullScreenMenuItem.Checked
+        ViewMenuItem12.Checked = Not ViewMenuItem12.Checked
+        Select Case ViewMenuItem12.Checked
             Case False
                 MainToolBar.Visible = True
-                NavigationPanel.Visible = True
-                StatusPanel.Visible = True
-                AddressComboBox.Visible = True
-                AddressLabel.Visible = True
+                SecondaryToolBar.Visible = True
+                MainStatusBar.Visible = True
+                MainComboBox.Visible = True
+                FieldsLabel.Visible = True
                 WindowState = FormWindowState.Normal
-                WebBrowser.FullScreen = False
+                Browser.FullScreen = False
                 LayoutToolbarControls()
                 LayoutStatusBarControls()
             Case True
                 MainToolBar.Visible = False
-                NavigationPanel.Visible = False
-                StatusPanel.Visible = False
-                AddressComboBox.Visible = False
-                AddressLabel.Visible = False
-                SidePanel.Visible = False
-                WebBrowser.FullScreen = True
+                SecondaryToolBar.Visible = False
+                MainStatusBar.Visible = False
+                MainComboBox.Visible = False
+                FieldsLabel.Visible = False
+                LeftPanel.Visible = False
+                Browser.FullScreen = True
                 WindowState = FormWindowState.Maximized
                 LayoutToolbarControls()
                 LayoutStatusBarControls()
@@ -264,11 +264,11 @@ Partial Public Class AutoFillBrowserForm
 #Region "Import Favourites from Browser"
 
     Private Sub ImportFavorites(ByVal sender As Object, ByVal e As EventArgs)
-        FavoritesFolderDialog.SelectedPath = Environment.GetFolderPath(Environment.SpecialFolder.Favorites)
-        Dim result As DialogResult = FavoritesFolderDialog.ShowDialog()
+        FolderBrowserDlg.SelectedPath = Environment.GetFolderPath(Environment.SpecialFolder.Favorites)
+        Dim result As DialogResult = FolderBrowserDlg.ShowDialog()
         Dim helper As ShellUIHelper = New ShellUIHelper()
         Try
-            helper.ImportExportFavorites(True, FavoritesFolderDialog.SelectedPath)
+            helper.ImportExportFavorites(True, FolderBrowserDlg.SelectedPath)
         Catch ex As Exception
             MsgBox(ex.Message.ToString())
         End Try
@@ -279,11 +279,11 @@ Partial Public Class AutoFillBrowserForm
 #Region "Export Favourites of Browser"
 
     Private Sub ExportFavorites(ByVal sender As Object, ByVal e As EventArgs)
-        FavoritesFolderDialog.SelectedPath = Environment.GetFolderPath(Environment.SpecialFolder.Favorites)
-        FavoritesFolderDialog.ShowDialog()
+        FolderBrowserDlg.SelectedPath = Environment.GetFolderPath(Environment.SpecialFolder.Favorites)
+        FolderBrowserDlg.ShowDialog()
         Dim helper As ShellUIHelper = New ShellUIHelper()
         Try
-            helper.ImportExportFavorites(False, FavoritesFolderDialog.SelectedPath)
+            helper.ImportExportFavorites(False, FolderBrowserDlg.SelectedPath)
         Catch ex As Exception
             MsgBox(ex.Message.ToString())
         End Try
@@ -328,7 +328,7 @@ Partial Public Class AutoFillBrowserForm
 
     Private Sub RefreshBrowser(ByVal sender As Object, ByVal e As EventArgs)
         Try
-            WebBrowser.Refresh()
+            Browser.Refresh()
         Catch ex As Exception
         End Try
     End Sub
@@ -340,7 +340,7 @@ Partial Public Class AutoFillBrowserForm
     Private Sub AddDesktopShortcut(ByVal sender As Object, ByVal e As EventArgs)
         Dim helper As ShellUIHelper = New ShellUIHelper()
         Try
-            helper.AddDesktopComponent(WebBrowser.LocationURL, StringDecryptor.Decrypt("", 183201084), System.Reflection.Missing.Value, System.Reflection.Missing.Value, System.Reflection.Missing.Value, System.Reflection.Missing.Value)
+            helper.AddDesktopComponent(Browser.LocationURL, StringDecryptor.Decrypt("", 183201084), System.Reflection.Missing.Value, System.Reflection.Missing.Value, System.Reflection.Missing.Value, System.Reflection.Missing.Value)
         Catch ex As Exception
             MsgBox(ex.Message.ToString())
         End Try
@@ -375,7 +375,7 @@ Partial Public Class AutoFillBrowserForm
 
 #End Region
 
-    Private _favoriteUrls As SortedList
+    Private _favoriteUrls As New SortedList
 
-    Private _menuIndex As Integer
+    Private _menuIndex As Integer = 2
 End Class

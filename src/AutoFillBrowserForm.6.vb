@@ -51,29 +51,29 @@ Partial Public Class AutoFillBrowserForm
         Dim lbl As Label
         Dim btn As ToolBar.ToolBarButtonCollection
         Dim i As Integer = 0
-        lbl = Label1
-        btn = ToolBar1.Buttons
+        lbl = FieldsLabel
+        btn = SecondaryToolBar.Buttons
         lbl.Left = btn(i).Rectangle.Left
-        Label1.Top = ToolBar1.Top + 2
-        ComboBox3.Left = Label1.Left + Label1.Width
-        ComboBox3.Top = Label1.Top + 2
-        ComboBox3.Width = ToolBar1.Width / 1.5
+        FieldsLabel.Top = SecondaryToolBar.Top + 2
+        MainComboBox.Left = FieldsLabel.Left + FieldsLabel.Width
+        MainComboBox.Top = FieldsLabel.Top + 2
+        MainComboBox.Width = SecondaryToolBar.Width / 1.5
     End Sub
 
     Private Sub LayoutStatusBarControls()
 
-        ProgressBar1.Top = StatusBar1.Top + 5
-        ProgressBar1.Width = StatusBar1.Panels(1).Width - 10
-        ProgressBar1.Left = StatusBar1.Panels(0).Width + 5
-        ProgressBar1.BringToFront()
+        MainProgressBar.Top = MainStatusBar.Top + 5
+        MainProgressBar.Width = MainStatusBar.Panels(1).Width - 10
+        MainProgressBar.Left = MainStatusBar.Panels(0).Width + 5
+        MainProgressBar.BringToFront()
 
     End Sub
 
     Private Sub LoadFileTree()
-        TreeView1.Nodes.Clear()
-        TreeView1.Nodes.Add("")
-        TreeView1.Nodes(0).ImageIndex = 20
-        TreeView1.Nodes(0).SelectedImageIndex = 20
+        TreeView2.Nodes.Clear()
+        TreeView2.Nodes.Add("")
+        TreeView2.Nodes(0).ImageIndex = 20
+        TreeView2.Nodes(0).SelectedImageIndex = 20
         Dim ite As TreeNode
         Try
 
@@ -91,7 +91,7 @@ Partial Public Class AutoFillBrowserForm
                         .Tag = Str0
                         .Text = array(digit)
                     End With
-                    TreeView1.Nodes(0).Nodes.Add(ite)
+                    TreeView2.Nodes(0).Nodes.Add(ite)
                 End If
             Next Str0
         Catch ex As Exception
@@ -99,7 +99,7 @@ Partial Public Class AutoFillBrowserForm
                             MessageBoxIcon.Error)
         End Try
         ite = Nothing
-        TreeView1.ExpandAll()
+        TreeView2.ExpandAll()
     End Sub
 
     Private Sub OnTreeNodeSelected(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs)
@@ -140,7 +140,7 @@ Partial Public Class AutoFillBrowserForm
                 Const sel = 1
                 Dim result1 As DialogResult
                 Dim files As String
-                Select Case ComboBox2.SelectedIndex
+                Select Case LeftTabControl.SelectedIndex
                     Case sel
                         Dim str3 As String = "" + _selectedNode.Text + ""
                         Dim str4 As String = ""
