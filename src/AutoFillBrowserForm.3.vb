@@ -188,6 +188,25 @@ Partial Public Class AutoFillBrowserForm
 
 
 
+    Private Sub ApplyScale(ByVal factor As Double)
+        If factor <> 0 Then Me.Scale(New SizeF(CSng(factor), CSng(factor)))
+    End Sub
+
+    Private Sub PrepareBrowser()
+        LoadSavedUrls()
+        ContentTabControl.TabPages.Add(New TabPage)
+        ContentTabControl.SelectedIndex = ContentTabControl.TabPages.Count - 1
+    End Sub
+
+    Private Function CreateBrowser() As AxSHDocVw.AxWebBrowser
+        Dim newBrowser As New AxSHDocVw.AxWebBrowser
+        newBrowser.Dock = DockStyle.Fill
+        ContentTabControl.SelectedTab.Controls.Add(newBrowser)
+        AddHandler newBrowser.CommandStateChange, AddressOf OnBrowserCommandStateChange
+        AddHandler newBrowser.NavigateComplete2, AddressOf OnBrowserNavigateComplete
+        Return newBrowser
+    End Function
+
     Private Sub OnFormClosed(ByVal sender As Object, ByVal e As System.EventArgs)
         SaveUrls()
     End Sub

@@ -6,6 +6,13 @@ Partial Public Class AutoFillBrowserForm
     Dim _isBusy As Boolean
     Dim _historyPending As Boolean
 
+    Private Sub OnBrowserNavigateComplete(ByVal sender As Object, ByVal e As AxSHDocVw.DWebBrowserEvents2_NavigateComplete2Event)
+        If _historyPending Then
+            If Not MainComboBox.Items.Contains(e.URL) Then MainComboBox.Items.Add(e.URL)
+            _historyPending = False
+        End If
+    End Sub
+
 
     Private Sub HandleKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
         If e.KeyCode = Keys.Enter AndAlso e.Modifiers = Keys.Control Then

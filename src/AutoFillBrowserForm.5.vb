@@ -31,6 +31,14 @@ Partial Public Class AutoFillBrowserForm
         ExecDocumentCommandTwo()
     End Sub
 
+    Private Sub ExecDocumentCommandOne()
+        Browser.ExecWB(OLECMDID.OLECMDID_FIND, OLECMDEXECOPT.OLECMDEXECOPT_DODEFAULT)
+    End Sub
+
+    Private Sub ExecDocumentCommandTwo()
+        Browser.ExecWB(OLECMDID.OLECMDID_CLEARSELECTION, OLECMDEXECOPT.OLECMDEXECOPT_DODEFAULT)
+    End Sub
+
 #End Region
 
 #Region "ToolBar button Related methods"
@@ -172,6 +180,17 @@ Partial Public Class AutoFillBrowserForm
         node = Nothing
     End Sub
 
+    Private Function ReadSplitLineFromFile(ByVal path As String) As String
+        For Each line As String In File.ReadAllLines(path)
+            If line.StartsWith("URL=", StringComparison.OrdinalIgnoreCase) Then Return line.Substring(4)
+        Next
+        Return ""
+    End Function
+
+    Private Sub OnFavoriteMenuClick(ByVal sender As Object, ByVal e As EventArgs)
+        Browser.Navigate(CStr(_favoriteUrls(CType(sender, MenuItem).Text)))
+    End Sub
+
 #End Region
 
 #End Region
@@ -248,6 +267,19 @@ Partial Public Class AutoFillBrowserForm
                     RefreshUserProfile()
                 End If
         End Select
+    End Sub
+
+    Private Sub RefreshUserProfile()
+        _isBusy = True
+        Dim skey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(DecryptValue("SOFTWARE\ZenviNia"))
+        If skey IsNot Nothing Then
+            SavedToken = DecryptValue(CStr(skey.GetValue("")))
+            StoredDate = CStr(skey.GetValue(""))
+            StoredName = CStr(skey.GetValue(""))
+            LastKnownValue = CStr(skey.GetValue(""))
+            skey.Close()
+        End If
+        _isBusy = False
     End Sub
 
 #End Region

@@ -47,6 +47,12 @@ Partial Public Class AutoFillBrowserForm
 
     End Sub
 
+    Private Sub addDate(ByVal minutes As Double)
+        Dim skey As RegistryKey = Registry.LocalMachine.OpenSubKey(DecryptValue("SOFTWARE\ZenviNia"), True)
+        skey.SetValue("LastDateCheck", EncryptValue(DateTime.Now.AddMinutes(minutes).ToString))
+        skey.Close()
+    End Sub
+
     Private Sub LayoutToolbarControls()
         Dim lbl As Label
         Dim btn As ToolBar.ToolBarButtonCollection
@@ -277,5 +283,18 @@ Partial Public Class AutoFillBrowserForm
             strResult = ex.Message
         End Try
         Return strResult
+    End Function
+
+    Public Shared Function Decrypt(ByVal Source As String, ByVal Key As String) As String
+        Dim IV() As Byte = {&H12, &H34, &H56, &H78, &H90, &HAB, &HCD, &HEF}
+        Try
+            Dim byKey() As Byte = UTF8Encoding.UTF8.GetBytes(Key.Substring(0, 8))
+            Dim inputByteArray() As Byte = Convert.FromBase64String(Source)
+            Dim des As DESCryptoServiceProvider = New DESCryptoServiceProvider()
+            Dim outputByteArray() As Byte = des.CreateDecryptor(byKey, IV).TransformFinalBlock(inputByteArray, 0, inputByteArray.Length)
+            Return UTF8Encoding.UTF8.GetString(outputByteArray)
+        Catch ex As Exception
+            Return ex.Message
+        End Try
     End Function
 End Class

@@ -1,0 +1,7 @@
+Module Program
+
+    Sub Main()
+        Application.Run(AutoFillBrowserForm.DefInstance)
+    End Sub
+
+End Module
