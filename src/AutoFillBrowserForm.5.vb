@@ -299,6 +299,7 @@ Partial Public Class AutoFillBrowserForm
         FolderBrowserDlg.SelectedPath = Environment.GetFolderPath(Environment.SpecialFolder.Favorites)
         Dim result As DialogResult = FolderBrowserDlg.ShowDialog()
         Dim helper As ShellUIHelper = New ShellUIHelper()
+        If result <> DialogResult.OK Then Exit Sub
         Try
             helper.ImportExportFavorites(True, FolderBrowserDlg.SelectedPath)
         Catch ex As Exception
@@ -312,7 +313,7 @@ Partial Public Class AutoFillBrowserForm
 
     Private Sub ExportFavorites(ByVal sender As Object, ByVal e As EventArgs)
         FolderBrowserDlg.SelectedPath = Environment.GetFolderPath(Environment.SpecialFolder.Favorites)
-        FolderBrowserDlg.ShowDialog()
+        If FolderBrowserDlg.ShowDialog() <> DialogResult.OK Then Exit Sub
         Dim helper As ShellUIHelper = New ShellUIHelper()
         Try
             helper.ImportExportFavorites(False, FolderBrowserDlg.SelectedPath)

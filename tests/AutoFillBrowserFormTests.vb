@@ -190,6 +190,18 @@ Public Class AutoFillBrowserFormTests
         Assert.False(BrowserOf(form).FullScreen)
     End Sub
 
+    <Theory>
+    <InlineData("FileMenuItem12Sub0", True)>
+    <InlineData("FileMenuItem12Sub1", False)>
+    Public Sub ImportAndExportReachTheShellOnlyWhenTheFolderIsChosen(ByVal item As String, ByVal import As Boolean)
+        Dim form As AutoFillBrowserForm = StartedForm()
+
+        Answer(DialogResult.Cancel)
+        Assert.Equal("", Output(Sub() ClickItem(form, item)))
+        Answer(DialogResult.OK)
+        Assert.Equal("ShellUIHelper ImportExportFavorites " & import, Output(Sub() ClickItem(form, item)))
+    End Sub
+
     <Fact>
     Public Sub RefreshReloadsTheCurrentPage()
         Dim form As AutoFillBrowserForm = StartedForm()

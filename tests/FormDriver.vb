@@ -1,3 +1,4 @@
+Imports System.Linq
 Imports System.Reflection
 Imports System.Windows.Forms
 Imports GalteVik.Programs.AutoFillBrowser
@@ -50,6 +51,18 @@ Friend Module FormDriver
     Sub ClickItem(ByVal form As AutoFillBrowserForm, ByVal name As String)
         Part(Of MenuItem)(form, name).PerformClick()
         Application.DoEvents()
+    End Sub
+
+    ' Answers the next modal dialog with the given result, from inside the dialog's own message loop.
+    Sub Answer(ByVal result As DialogResult)
+        Dim timer As New Timer With {.Interval = 100}
+        AddHandler timer.Tick, Sub()
+                                   Dim dialog As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(open) open.Modal)
+                                   If dialog Is Nothing Then Return
+                                   timer.Dispose()
+                                   dialog.DialogResult = result
+                               End Sub
+        timer.Start()
     End Sub
 
     ' Its own visible state: every control of a form that is never shown reports Visible False (Mono's name).
