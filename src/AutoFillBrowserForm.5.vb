@@ -128,7 +128,7 @@ Partial Public Class AutoFillBrowserForm
                     node.SelectedImageIndex = 16
                     node.Tag = ReadSplitLineFromFile(currentPath)
                     FavoritesMenu.MenuItems.Add(Microsoft.VisualBasic.Left(node.Text, 16), New EventHandler(AddressOf OnFavoriteMenuClick))
-                    _favoriteUrls.Add(Microsoft.VisualBasic.Left(node.Text, 16), node.Tag)
+                    If Not _favoriteUrls.ContainsKey(Microsoft.VisualBasic.Left(node.Text, 16)) Then _favoriteUrls.Add(Microsoft.VisualBasic.Left(node.Text, 16), node.Tag)
                     TreeView1.Nodes(0).Nodes.Add(node)
                 End If
             Next
@@ -171,7 +171,7 @@ Partial Public Class AutoFillBrowserForm
                     node.SelectedImageIndex = 16
                     node.Tag = ReadSplitLineFromFile(currentPath)
                     FavoritesMenu.MenuItems(_menuIndex).MenuItems.Add(Microsoft.VisualBasic.Left(node.Text, 16), New EventHandler(AddressOf OnFavoriteMenuClick))
-                    _favoriteUrls.Add(Microsoft.VisualBasic.Left(node.Text, 16), node.Tag)
+                    If Not _favoriteUrls.ContainsKey(Microsoft.VisualBasic.Left(node.Text, 16)) Then _favoriteUrls.Add(Microsoft.VisualBasic.Left(node.Text, 16), node.Tag)
                     parentNode.Nodes.Add(node)
                 End If
             Next
