@@ -233,6 +233,7 @@ Partial Public Class AutoFillBrowserForm
                 MainStatusBar.Visible = True
                 MainComboBox.Visible = True
                 FieldsLabel.Visible = True
+                LeftPanel.Visible = True
                 WindowState = FormWindowState.Normal
                 Browser.FullScreen = False
                 LayoutToolbarControls()

@@ -187,6 +187,7 @@ Public Class AutoFillBrowserFormTests
 
         ClickItem(form, "ViewMenuItem12")
         Assert.All(bars, Sub(name) Assert.True(Shown(form, name), name))
+        Assert.True(Shown(form, "LeftPanel"))
         Assert.False(BrowserOf(form).FullScreen)
     End Sub
 
