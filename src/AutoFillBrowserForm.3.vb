@@ -94,6 +94,7 @@ Partial Public Class AutoFillBrowserForm
                 Try
                     Browser.Navigate(MainComboBox.Text)
                 Catch ex As Exception
+                    MessageBox.Show(ex.Message.ToString, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End Try
             Case "Option" 'Option
                 ToolsMenu.PerformClick()

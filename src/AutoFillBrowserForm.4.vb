@@ -79,9 +79,9 @@ Partial Public Class AutoFillBrowserForm
 
             OpenFileDlg.Filter = "All Files (*.*)|*.*"
             OpenFileDlg.Title = "Select a File"
-            OpenFileDlg.ShowDialog()
+            Dim result As DialogResult = OpenFileDlg.ShowDialog()
 
-            If OpenFileDlg.FileName > Nothing Then
+            If result = DialogResult.OK AndAlso OpenFileDlg.FileName > Nothing Then
                 Browser.Navigate(OpenFileDlg.FileName)
             End If
         Catch ex As Exception
