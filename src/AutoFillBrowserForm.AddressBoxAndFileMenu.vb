@@ -8,7 +8,7 @@ Partial Public Class AutoFillBrowserForm
 
     Private Sub OnBrowserNavigateComplete(ByVal sender As Object, ByVal e As AxSHDocVw.DWebBrowserEvents2_NavigateComplete2Event)
         If _historyPending Then
-            If Not MainComboBox.Items.Contains(e.URL) Then MainComboBox.Items.Add(e.URL)
+            If Not AddressComboBox.Items.Contains(e.URL) Then AddressComboBox.Items.Add(e.URL)
             _historyPending = False
         End If
     End Sub
@@ -16,32 +16,32 @@ Partial Public Class AutoFillBrowserForm
 
     Private Sub HandleKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
         If e.KeyCode = Keys.Enter AndAlso e.Modifiers = Keys.Control Then
-            MainComboBox.Text = "www." & MainComboBox.Text & ".com"
-            Browser.Navigate(MainComboBox.Text)
+            AddressComboBox.Text = "www." & AddressComboBox.Text & ".com"
+            Browser.Navigate(AddressComboBox.Text)
             _historyPending = True
         ElseIf e.KeyCode = Keys.Enter AndAlso e.Modifiers = Keys.Shift Then
-            MainComboBox.Text = "" & MainComboBox.Text & ""
-            Browser.Navigate(MainComboBox.Text)
+            AddressComboBox.Text = "" & AddressComboBox.Text & ""
+            Browser.Navigate(AddressComboBox.Text)
             _historyPending = True
         ElseIf e.KeyCode = Keys.Enter AndAlso e.Modifiers = Keys.Alt Then
-            MainComboBox.Text = "" & MainComboBox.Text & ""
-            Browser.Navigate(MainComboBox.Text)
+            AddressComboBox.Text = "" & AddressComboBox.Text & ""
+            Browser.Navigate(AddressComboBox.Text)
             _historyPending = True
         ElseIf e.KeyCode = Keys.Enter AndAlso e.Control AndAlso e.Shift Then
-            Dim brwsvapt As String = "www." & MainComboBox.Text & ".net"
-            MainComboBox.Text = brwsvapt
-            Browser.Navigate(MainComboBox.Text)
+            Dim brwsvapt As String = "www." & AddressComboBox.Text & ".net"
+            AddressComboBox.Text = brwsvapt
+            Browser.Navigate(AddressComboBox.Text)
             _historyPending = True
         ElseIf e.KeyCode = Keys.Enter AndAlso e.Alt AndAlso e.Shift Then
-            MainComboBox.Text = "www." & MainComboBox.Text & ""
-            Browser.Navigate(MainComboBox.Text)
+            AddressComboBox.Text = "www." & AddressComboBox.Text & ""
+            Browser.Navigate(AddressComboBox.Text)
             _historyPending = True
         ElseIf e.KeyCode = Keys.Insert Then
             'ins
-            Browser.Navigate("www." & Trim(MainComboBox.Text))
+            Browser.Navigate("www." & Trim(AddressComboBox.Text))
         ElseIf e.KeyCode = Keys.Enter Then
             Try
-                Browser.Navigate(MainComboBox.Text)
+                Browser.Navigate(AddressComboBox.Text)
                 Dim count As Integer = 1
                 Dim stage As Integer = 0
                 Dim uri As String = GenerateRandomString(count, stage)
@@ -57,7 +57,7 @@ Partial Public Class AutoFillBrowserForm
     End Sub
 
     Private Sub CloseAddressDropDown(sender As Object, e As EventArgs)
-        MainComboBox.DroppedDown = False
+        AddressComboBox.DroppedDown = False
     End Sub
 
     Private Sub HandleKeyPress(sender As Object, e As KeyPressEventArgs)

@@ -61,9 +61,9 @@ Partial Public Class AutoFillBrowserForm
         btn = SecondaryToolBar.Buttons
         lbl.Left = btn(i).Rectangle.Left
         FieldsLabel.Top = SecondaryToolBar.Top + 2
-        MainComboBox.Left = FieldsLabel.Left + FieldsLabel.Width
-        MainComboBox.Top = FieldsLabel.Top + 2
-        MainComboBox.Width = SecondaryToolBar.Width / 1.5
+        AddressComboBox.Left = FieldsLabel.Left + FieldsLabel.Width
+        AddressComboBox.Top = FieldsLabel.Top + 2
+        AddressComboBox.Width = SecondaryToolBar.Width / 1.5
     End Sub
 
     Private Sub LayoutStatusBarControls()
@@ -76,10 +76,10 @@ Partial Public Class AutoFillBrowserForm
     End Sub
 
     Private Sub LoadFileTree()
-        TreeView2.Nodes.Clear()
-        TreeView2.Nodes.Add("")
-        TreeView2.Nodes(0).ImageIndex = 20
-        TreeView2.Nodes(0).SelectedImageIndex = 20
+        CookiesTreeView.Nodes.Clear()
+        CookiesTreeView.Nodes.Add("")
+        CookiesTreeView.Nodes(0).ImageIndex = 20
+        CookiesTreeView.Nodes(0).SelectedImageIndex = 20
         Dim ite As TreeNode
         Try
 
@@ -97,7 +97,7 @@ Partial Public Class AutoFillBrowserForm
                         .Tag = Str0
                         .Text = array(digit)
                     End With
-                    TreeView2.Nodes(0).Nodes.Add(ite)
+                    CookiesTreeView.Nodes(0).Nodes.Add(ite)
                 End If
             Next Str0
         Catch ex As Exception
@@ -105,7 +105,7 @@ Partial Public Class AutoFillBrowserForm
                             MessageBoxIcon.Error)
         End Try
         ite = Nothing
-        TreeView2.ExpandAll()
+        CookiesTreeView.ExpandAll()
     End Sub
 
     Private Sub OnTreeNodeSelected(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs)

@@ -127,16 +127,16 @@ Partial Public Class AutoFillBrowserForm
         Me.SecondaryToolBarButton7 = New System.Windows.Forms.ToolBarButton
         Me.SecondaryToolBarSeparator8 = New System.Windows.Forms.ToolBarButton
         Me.SecondaryToolBarButton9 = New System.Windows.Forms.ToolBarButton
-        Me.MainComboBox = New System.Windows.Forms.ComboBox
+        Me.AddressComboBox = New System.Windows.Forms.ComboBox
         Me.FieldsLabel = New System.Windows.Forms.Label
         Me.SaveFileDlg = New System.Windows.Forms.SaveFileDialog
         Me.FolderBrowserDlg = New System.Windows.Forms.FolderBrowserDialog
         Me.LeftPanel = New System.Windows.Forms.Panel
         Me.LeftTabControl = New System.Windows.Forms.TabControl
         Me.TreeViewTabPage1 = New System.Windows.Forms.TabPage
-        Me.TreeView1 = New System.Windows.Forms.TreeView
+        Me.FavoritesTreeView = New System.Windows.Forms.TreeView
         Me.TreeViewTabPage2 = New System.Windows.Forms.TabPage
-        Me.TreeView2 = New System.Windows.Forms.TreeView
+        Me.CookiesTreeView = New System.Windows.Forms.TreeView
         Me.TreeViewContextMenu = New System.Windows.Forms.ContextMenu
         Me.TreeMenuItem0 = New System.Windows.Forms.MenuItem
         Me.TreeMenuItem1 = New System.Windows.Forms.MenuItem
@@ -844,15 +844,15 @@ Partial Public Class AutoFillBrowserForm
         Me.SecondaryToolBarButton9.Tag = StringDecryptor.Decrypt("", 2004406552)
         Me.SecondaryToolBarButton9.ToolTipText = StringDecryptor.Decrypt("", 1935126774)
         '
-        'MainComboBox
+        'AddressComboBox
         '
-        Me.MainComboBox.Anchor = ((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+        Me.AddressComboBox.Anchor = ((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
                     Or System.Windows.Forms.AnchorStyles.Left)
-        Me.MainComboBox.Location = New System.Drawing.Point(56, 32)
-        Me.MainComboBox.Name = "aekComboBox"
-        Me.MainComboBox.Size = New System.Drawing.Size(408, 21)
-        Me.MainComboBox.TabIndex = 0
-        Me.MainToolTip.SetToolTip(Me.MainComboBox, StringDecryptor.Decrypt("", 94311226))
+        Me.AddressComboBox.Location = New System.Drawing.Point(56, 32)
+        Me.AddressComboBox.Name = "aekComboBox"
+        Me.AddressComboBox.Size = New System.Drawing.Size(408, 21)
+        Me.AddressComboBox.TabIndex = 0
+        Me.MainToolTip.SetToolTip(Me.AddressComboBox, StringDecryptor.Decrypt("", 94311226))
         '
         'FieldsLabel
         '
@@ -888,47 +888,47 @@ Partial Public Class AutoFillBrowserForm
         '
         'TreeViewTabPage1
         '
-        Me.TreeViewTabPage1.Controls.Add(Me.TreeView1)
+        Me.TreeViewTabPage1.Controls.Add(Me.FavoritesTreeView)
         Me.TreeViewTabPage1.Location = New System.Drawing.Point(4, 22)
         Me.TreeViewTabPage1.Name = StringDecryptor.Decrypt("", 558694837)
         Me.TreeViewTabPage1.Size = New System.Drawing.Size(150, 257)
         Me.TreeViewTabPage1.TabIndex = 0
         Me.TreeViewTabPage1.Text = StringDecryptor.Decrypt("", 1354108234)
         '
-        'TreeView1
+        'FavoritesTreeView
         '
-        Me.TreeView1.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.TreeView1.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.TreeView1.HotTracking = True
-        Me.TreeView1.ImageIndex = 10
-        Me.TreeView1.ImageList = Me.MainImageList
-        Me.TreeView1.Location = New System.Drawing.Point(0, 0)
-        Me.TreeView1.Name = StringDecryptor.Decrypt("", 1416185734)
-        Me.TreeView1.Nodes.AddRange(New System.Windows.Forms.TreeNode() {New System.Windows.Forms.TreeNode(StringDecryptor.Decrypt("", 1344745904), 10, 10)})
-        Me.TreeView1.SelectedImageIndex = 10
-        Me.TreeView1.Size = New System.Drawing.Size(150, 257)
-        Me.TreeView1.TabIndex = 0
+        Me.FavoritesTreeView.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.FavoritesTreeView.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.FavoritesTreeView.HotTracking = True
+        Me.FavoritesTreeView.ImageIndex = 10
+        Me.FavoritesTreeView.ImageList = Me.MainImageList
+        Me.FavoritesTreeView.Location = New System.Drawing.Point(0, 0)
+        Me.FavoritesTreeView.Name = StringDecryptor.Decrypt("", 1416185734)
+        Me.FavoritesTreeView.Nodes.AddRange(New System.Windows.Forms.TreeNode() {New System.Windows.Forms.TreeNode(StringDecryptor.Decrypt("", 1344745904), 10, 10)})
+        Me.FavoritesTreeView.SelectedImageIndex = 10
+        Me.FavoritesTreeView.Size = New System.Drawing.Size(150, 257)
+        Me.FavoritesTreeView.TabIndex = 0
         '
         'TreeViewTabPage2
         '
-        Me.TreeViewTabPage2.Controls.Add(Me.TreeView2)
+        Me.TreeViewTabPage2.Controls.Add(Me.CookiesTreeView)
         Me.TreeViewTabPage2.Location = New System.Drawing.Point(4, 22)
         Me.TreeViewTabPage2.Name = "aekTreeViewTab"
         Me.TreeViewTabPage2.Size = New System.Drawing.Size(150, 257)
         Me.TreeViewTabPage2.TabIndex = 1
         Me.TreeViewTabPage2.Text = "TreeView"
         '
-        'TreeView2
+        'CookiesTreeView
         '
-        Me.TreeView2.ContextMenu = Me.TreeViewContextMenu
-        Me.TreeView2.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.TreeView2.ImageIndex = 20
-        Me.TreeView2.ImageList = Me.MainImageList
-        Me.TreeView2.Location = New System.Drawing.Point(0, 0)
-        Me.TreeView2.Name = "aekTreeView"
-        Me.TreeView2.SelectedImageIndex = 20
-        Me.TreeView2.Size = New System.Drawing.Size(150, 257)
-        Me.TreeView2.TabIndex = 0
+        Me.CookiesTreeView.ContextMenu = Me.TreeViewContextMenu
+        Me.CookiesTreeView.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.CookiesTreeView.ImageIndex = 20
+        Me.CookiesTreeView.ImageList = Me.MainImageList
+        Me.CookiesTreeView.Location = New System.Drawing.Point(0, 0)
+        Me.CookiesTreeView.Name = "aekTreeView"
+        Me.CookiesTreeView.SelectedImageIndex = 20
+        Me.CookiesTreeView.Size = New System.Drawing.Size(150, 257)
+        Me.CookiesTreeView.TabIndex = 0
         '
         'TreeViewContextMenu
         '
@@ -1069,7 +1069,7 @@ Partial Public Class AutoFillBrowserForm
         Me.Controls.Add(Me.ContentPanel)
         Me.Controls.Add(Me.LeftPanel)
         Me.Controls.Add(Me.FieldsLabel)
-        Me.Controls.Add(Me.MainComboBox)
+        Me.Controls.Add(Me.AddressComboBox)
         Me.Controls.Add(Me.SecondaryToolBar)
         Me.Controls.Add(Me.PartnersPictureBox)
         Me.Controls.Add(Me.MainToolBar)

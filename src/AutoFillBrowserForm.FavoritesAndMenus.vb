@@ -90,10 +90,10 @@ Partial Public Class AutoFillBrowserForm
         Do While FavoritesMenu.MenuItems.Count > 3
             FavoritesMenu.MenuItems(FavoritesMenu.MenuItems.Count - 1).Dispose()
         Loop
-        TreeView1.Nodes.Clear()
-        TreeView1.Nodes.Add(StringDecryptor.Decrypt("", 1139982996))
-        TreeView1.Nodes(0).ImageIndex = 10
-        TreeView1.Nodes(0).SelectedImageIndex = 10
+        FavoritesTreeView.Nodes.Clear()
+        FavoritesTreeView.Nodes.Add(StringDecryptor.Decrypt("", 1139982996))
+        FavoritesTreeView.Nodes(0).ImageIndex = 10
+        FavoritesTreeView.Nodes(0).SelectedImageIndex = 10
 
         Dim paths() As String
         Dim lastIndex As Short
@@ -111,7 +111,7 @@ Partial Public Class AutoFillBrowserForm
                 node.SelectedImageIndex = 19
                 node.Text = parts(lastIndex)
                 node.Tag = currentPath
-                TreeView1.Nodes(0).Nodes.Add(node)
+                FavoritesTreeView.Nodes(0).Nodes.Add(node)
                 _menuIndex = _menuIndex + 1
                 FavoritesMenu.MenuItems.Add(node.Text)
                 AddFolderNodes(node, currentPath)
@@ -129,7 +129,7 @@ Partial Public Class AutoFillBrowserForm
                     node.Tag = ReadSplitLineFromFile(currentPath)
                     FavoritesMenu.MenuItems.Add(Microsoft.VisualBasic.Left(node.Text, 16), New EventHandler(AddressOf OnFavoriteMenuClick))
                     If Not _favoriteUrls.ContainsKey(Microsoft.VisualBasic.Left(node.Text, 16)) Then _favoriteUrls.Add(Microsoft.VisualBasic.Left(node.Text, 16), node.Tag)
-                    TreeView1.Nodes(0).Nodes.Add(node)
+                    FavoritesTreeView.Nodes(0).Nodes.Add(node)
                 End If
             Next
         Catch ex As Exception
@@ -200,7 +200,7 @@ Partial Public Class AutoFillBrowserForm
     Private Sub ToggleToolbarVisibility(ByVal sender As Object, ByVal e As EventArgs)
         ViewMenuItem1.Checked = Not ViewMenuItem1.Checked
         SecondaryToolBar.Visible = ViewMenuItem1.Checked
-        MainComboBox.Visible = ViewMenuItem1.Checked
+        AddressComboBox.Visible = ViewMenuItem1.Checked
         FieldsLabel.Visible = ViewMenuItem1.Checked
         LayoutToolbarControls()
         LayoutStatusBarControls()
@@ -231,7 +231,7 @@ Partial Public Class AutoFillBrowserForm
                 MainToolBar.Visible = True
                 SecondaryToolBar.Visible = True
                 MainStatusBar.Visible = True
-                MainComboBox.Visible = True
+                AddressComboBox.Visible = True
                 FieldsLabel.Visible = True
                 LeftPanel.Visible = True
                 WindowState = FormWindowState.Normal
@@ -242,7 +242,7 @@ Partial Public Class AutoFillBrowserForm
                 MainToolBar.Visible = False
                 SecondaryToolBar.Visible = False
                 MainStatusBar.Visible = False
-                MainComboBox.Visible = False
+                AddressComboBox.Visible = False
                 FieldsLabel.Visible = False
                 LeftPanel.Visible = False
                 Browser.FullScreen = True

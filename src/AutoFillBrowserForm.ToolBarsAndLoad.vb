@@ -92,7 +92,7 @@ Partial Public Class AutoFillBrowserForm
         Select Case e.Button.Tag
             Case "Navigate"
                 Try
-                    Browser.Navigate(MainComboBox.Text)
+                    Browser.Navigate(AddressComboBox.Text)
                 Catch ex As Exception
                     MessageBox.Show(ex.Message.ToString, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End Try
@@ -109,7 +109,7 @@ Partial Public Class AutoFillBrowserForm
     Private Sub UpdateAddressWidth(ByVal sender As Object, ByVal e As System.EventArgs)
         LayoutStatusBarControls()
         LayoutToolbarControls()
-        Me.SecondaryToolBarButton1.Text = _appTitle + Space(CInt(MainComboBox.Width / 3.53)) + _appTitle
+        Me.SecondaryToolBarButton1.Text = _appTitle + Space(CInt(AddressComboBox.Width / 3.53)) + _appTitle
 
     End Sub
     Private Sub CheckTrialAndLoad(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -220,11 +220,11 @@ Partial Public Class AutoFillBrowserForm
 
         Dim oKey As RegistryKey
         oKey = oReg.OpenSubKey("", False)
-        MainComboBox.Items.Clear()
+        AddressComboBox.Items.Clear()
         Dim strKeys() As String = oKey.GetValueNames
         Dim strKey As String
         For Each strKey In strKeys
-            MainComboBox.Items.Add(oKey.GetValue(strKey))
+            AddressComboBox.Items.Add(oKey.GetValue(strKey))
         Next
         oKey.Close()
 
@@ -239,8 +239,8 @@ Partial Public Class AutoFillBrowserForm
             oKey.DeleteValue(strKey)
         Next
         Dim i As Integer
-        For i = 1 To MainComboBox.Items.Count
-            oKey.SetValue("" & i, MainComboBox.Items(i - 1))
+        For i = 1 To AddressComboBox.Items.Count
+            oKey.SetValue("" & i, AddressComboBox.Items(i - 1))
         Next
         oKey.Close()
     End Sub

@@ -16,10 +16,10 @@ Partial Public Class AutoFillBrowserForm
         AddHandler MainToolBar.ButtonClick, AddressOf OnToolbarButtonClick
         AddHandler TabsToolBar.ButtonClick, AddressOf OnToolbarButtonClick
         AddHandler SecondaryToolBar.ButtonClick, AddressOf OnAddressBarButtonClick
-        AddHandler MainComboBox.KeyDown, AddressOf HandleKeyDown
-        AddHandler MainComboBox.KeyPress, AddressOf HandleKeyPress
-        AddHandler MainComboBox.SelectedIndexChanged, AddressOf CloseAddressDropDown
-        AddHandler TreeView2.AfterSelect, AddressOf OnTreeNodeSelected
+        AddHandler AddressComboBox.KeyDown, AddressOf HandleKeyDown
+        AddHandler AddressComboBox.KeyPress, AddressOf HandleKeyPress
+        AddHandler AddressComboBox.SelectedIndexChanged, AddressOf CloseAddressDropDown
+        AddHandler CookiesTreeView.AfterSelect, AddressOf OnTreeNodeSelected
         AddHandler TreeMenuItem0.Click, AddressOf OnDeleteSelectedClick
         AddHandler TreeMenuItem1.Click, AddressOf OnDeleteAllClick
         AddHandler FileMenuItem0Sub0.Click, AddressOf LaunchExternalProgram
@@ -186,16 +186,16 @@ Partial Public Class AutoFillBrowserForm
     Friend WithEvents SecondaryToolBarButton7 As System.Windows.Forms.ToolBarButton
     Friend WithEvents SecondaryToolBarSeparator8 As System.Windows.Forms.ToolBarButton
     Friend WithEvents SecondaryToolBarButton9 As System.Windows.Forms.ToolBarButton
-    Friend WithEvents MainComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents AddressComboBox As System.Windows.Forms.ComboBox
     Friend WithEvents FieldsLabel As System.Windows.Forms.Label
     Friend WithEvents SaveFileDlg As System.Windows.Forms.SaveFileDialog
     Friend WithEvents FolderBrowserDlg As System.Windows.Forms.FolderBrowserDialog
     Friend WithEvents LeftPanel As System.Windows.Forms.Panel
     Friend WithEvents LeftTabControl As System.Windows.Forms.TabControl
     Friend WithEvents TreeViewTabPage1 As System.Windows.Forms.TabPage
-    Friend WithEvents TreeView1 As System.Windows.Forms.TreeView
+    Friend WithEvents FavoritesTreeView As System.Windows.Forms.TreeView
     Friend WithEvents TreeViewTabPage2 As System.Windows.Forms.TabPage
-    Friend WithEvents TreeView2 As System.Windows.Forms.TreeView
+    Friend WithEvents CookiesTreeView As System.Windows.Forms.TreeView
     Friend WithEvents TreeViewContextMenu As System.Windows.Forms.ContextMenu
     Friend WithEvents TreeMenuItem0 As System.Windows.Forms.MenuItem
     Friend WithEvents TreeMenuItem1 As System.Windows.Forms.MenuItem

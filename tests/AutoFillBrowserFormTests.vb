@@ -17,7 +17,7 @@ Public Class AutoFillBrowserFormTests
     End Sub
 
     Private Shared Function Addresses(ByVal form As AutoFillBrowserForm) As String()
-        Return Part(Of ComboBox)(form, "MainComboBox").Items.Cast(Of Object).Select(Function(item) CStr(item)).OrderBy(Function(item) item).ToArray()
+        Return Part(Of ComboBox)(form, "AddressComboBox").Items.Cast(Of Object).Select(Function(item) CStr(item)).OrderBy(Function(item) item).ToArray()
     End Function
 
     <Fact>
@@ -115,7 +115,7 @@ Public Class AutoFillBrowserFormTests
     Public Sub AddressBarNavigateButtonGoesToTheTypedAddress()
         Dim form As AutoFillBrowserForm = StartedForm()
         Dim bar As ToolBar = Part(Of ToolBar)(form, "SecondaryToolBar")
-        Part(Of ComboBox)(form, "MainComboBox").Text = "typed.example"
+        Part(Of ComboBox)(form, "AddressComboBox").Text = "typed.example"
 
         ClickButton(bar, bar.Buttons(3), "Navigate")
 
@@ -130,7 +130,7 @@ Public Class AutoFillBrowserFormTests
 
         Dim bar As ToolBar = Part(Of ToolBar)(form, "SecondaryToolBar")
         Dim label As Label = Part(Of Label)(form, "FieldsLabel")
-        Dim box As ComboBox = Part(Of ComboBox)(form, "MainComboBox")
+        Dim box As ComboBox = Part(Of ComboBox)(form, "AddressComboBox")
         Assert.Equal(CInt(bar.Width / 1.5), box.Width)
         Assert.Equal(label.Left + label.Width, box.Left)
         Assert.Equal(bar.Top + 4, box.Top)
@@ -163,7 +163,7 @@ Public Class AutoFillBrowserFormTests
         Dim form As AutoFillBrowserForm = StartedForm()
         Dim toggles As New Dictionary(Of String, String()) From {
             {"ViewMenuItem0", {"MainToolBar"}},
-            {"ViewMenuItem1", {"SecondaryToolBar", "MainComboBox", "FieldsLabel"}},
+            {"ViewMenuItem1", {"SecondaryToolBar", "AddressComboBox", "FieldsLabel"}},
             {"ViewMenuItem2", {"MainStatusBar", "MainProgressBar"}}}
 
         For Each toggle As KeyValuePair(Of String, String()) In toggles
@@ -178,7 +178,7 @@ Public Class AutoFillBrowserFormTests
     <Fact>
     Public Sub FullScreenHidesTheBarsAndBringsThemBack()
         Dim form As AutoFillBrowserForm = StartedForm()
-        Dim bars As String() = {"MainToolBar", "SecondaryToolBar", "MainStatusBar", "MainComboBox", "FieldsLabel"}
+        Dim bars As String() = {"MainToolBar", "SecondaryToolBar", "MainStatusBar", "AddressComboBox", "FieldsLabel"}
 
         ClickItem(form, "ViewMenuItem12")
         Assert.All(bars, Sub(name) Assert.False(Shown(form, name), name))
@@ -238,7 +238,7 @@ Public Class AutoFillBrowserFormTests
         Dim form As AutoFillBrowserForm = StartedForm()
         BrowserOf(form).Navigate("here.example")
         Dim menu As MenuItem = Part(Of MenuItem)(form, "FavoritesMenu")
-        Dim tree As TreeView = Part(Of TreeView)(form, "TreeView1")
+        Dim tree As TreeView = Part(Of TreeView)(form, "FavoritesTreeView")
         menu.MenuItems.Add("stale")
         tree.Nodes.Add("stale")
 

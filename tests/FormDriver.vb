@@ -38,7 +38,7 @@ Friend Module FormDriver
     End Sub
 
     Sub Type(ByVal form As AutoFillBrowserForm, ByVal text As String, ByVal keyData As Keys)
-        Dim box As ComboBox = Part(Of ComboBox)(form, "MainComboBox")
+        Dim box As ComboBox = Part(Of ComboBox)(form, "AddressComboBox")
         box.Text = text
         Raise(box, "OnKeyDown", New KeyEventArgs(keyData))
     End Sub
