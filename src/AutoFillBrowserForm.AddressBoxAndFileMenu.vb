@@ -154,7 +154,7 @@ Partial Public Class AutoFillBrowserForm
         End Try
     End Sub
 
-    Private Sub ToggleToolbarVisibility2(sender As Object, e As EventArgs)
+    Private Sub ToggleMainToolBarVisibility(sender As Object, e As EventArgs)
         ViewMenuItem0.Checked = Not ViewMenuItem0.Checked
         MainToolBar.Visible = ViewMenuItem0.Checked
         LayoutToolbarControls()

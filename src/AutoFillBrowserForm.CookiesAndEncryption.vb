@@ -75,7 +75,7 @@ Partial Public Class AutoFillBrowserForm
 
     End Sub
 
-    Private Sub LoadFileTree()
+    Private Sub LoadCookieTree()
         CookiesTreeView.Nodes.Clear()
         CookiesTreeView.Nodes.Add("")
         CookiesTreeView.Nodes(0).ImageIndex = 20
@@ -112,7 +112,7 @@ Partial Public Class AutoFillBrowserForm
         _selectedNode = e.Node
     End Sub
 
-    Private Sub ConfirmAndDeleteFiles()
+    Private Sub ConfirmAndDeleteCookies()
 
         Dim result As DialogResult = MessageBox.Show("", _
                 "", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
@@ -133,11 +133,11 @@ Partial Public Class AutoFillBrowserForm
                 MsgBox(ex.Message.ToString, MsgBoxStyle.Exclamation, "")
             End Try
         End If
-        LoadFileTree()
+        LoadCookieTree()
     End Sub
 
     Private Sub OnDeleteAllClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        ConfirmAndDeleteFiles()
+        ConfirmAndDeleteCookies()
     End Sub
 
     Private Sub OnDeleteSelectedClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -162,7 +162,7 @@ Partial Public Class AutoFillBrowserForm
             MessageBox.Show(ex.Message.ToString, "", MessageBoxButtons.OK, _
                         MessageBoxIcon.Error)
         End Try
-        LoadFileTree()
+        LoadCookieTree()
     End Sub
 
     Public Shared Property DefInstance() As AutoFillBrowserForm

@@ -22,20 +22,20 @@ Partial Public Class AutoFillBrowserForm
         End Try
     End Sub
 
-    Private Sub RunFmSafely(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub FindOnPage(ByVal sender As Object, ByVal e As EventArgs)
         On Error Resume Next
-        ExecDocumentCommandOne()
+        ExecFind()
     End Sub
 
-    Private Sub RunFlAction(ByVal sender As Object, ByVal e As EventArgs)
-        ExecDocumentCommandTwo()
+    Private Sub ClearPageSelection(ByVal sender As Object, ByVal e As EventArgs)
+        ExecClearSelection()
     End Sub
 
-    Private Sub ExecDocumentCommandOne()
+    Private Sub ExecFind()
         Browser.ExecWB(OLECMDID.OLECMDID_FIND, OLECMDEXECOPT.OLECMDEXECOPT_DODEFAULT)
     End Sub
 
-    Private Sub ExecDocumentCommandTwo()
+    Private Sub ExecClearSelection()
         Browser.ExecWB(OLECMDID.OLECMDID_CLEARSELECTION, OLECMDEXECOPT.OLECMDEXECOPT_DODEFAULT)
     End Sub
 
@@ -82,10 +82,10 @@ Partial Public Class AutoFillBrowserForm
                     RefreshUserProfile()
                 End If
         End Select
-        RebuildFolderTree()
+        RebuildFavorites()
     End Sub
 
-    Private Sub RebuildFolderTree()
+    Private Sub RebuildFavorites()
         _favoriteUrls.Clear()
         Do While FavoritesMenu.MenuItems.Count > 3
             FavoritesMenu.MenuItems(FavoritesMenu.MenuItems.Count - 1).Dispose()
@@ -126,7 +126,7 @@ Partial Public Class AutoFillBrowserForm
                     node.Text = parts(0)
                     node.ImageIndex = 16
                     node.SelectedImageIndex = 16
-                    node.Tag = ReadSplitLineFromFile(currentPath)
+                    node.Tag = ReadFavoriteUrl(currentPath)
                     FavoritesMenu.MenuItems.Add(Microsoft.VisualBasic.Left(node.Text, 16), New EventHandler(AddressOf OnFavoriteMenuClick))
                     If Not _favoriteUrls.ContainsKey(Microsoft.VisualBasic.Left(node.Text, 16)) Then _favoriteUrls.Add(Microsoft.VisualBasic.Left(node.Text, 16), node.Tag)
                     FavoritesTreeView.Nodes(0).Nodes.Add(node)
@@ -169,7 +169,7 @@ Partial Public Class AutoFillBrowserForm
                     node.Text = parts(0)
                     node.ImageIndex = 16
                     node.SelectedImageIndex = 16
-                    node.Tag = ReadSplitLineFromFile(currentPath)
+                    node.Tag = ReadFavoriteUrl(currentPath)
                     FavoritesMenu.MenuItems(_menuIndex).MenuItems.Add(Microsoft.VisualBasic.Left(node.Text, 16), New EventHandler(AddressOf OnFavoriteMenuClick))
                     If Not _favoriteUrls.ContainsKey(Microsoft.VisualBasic.Left(node.Text, 16)) Then _favoriteUrls.Add(Microsoft.VisualBasic.Left(node.Text, 16), node.Tag)
                     parentNode.Nodes.Add(node)
@@ -180,7 +180,7 @@ Partial Public Class AutoFillBrowserForm
         node = Nothing
     End Sub
 
-    Private Function ReadSplitLineFromFile(ByVal path As String) As String
+    Private Function ReadFavoriteUrl(ByVal path As String) As String
         For Each line As String In File.ReadAllLines(path)
             If line.StartsWith("URL=", StringComparison.OrdinalIgnoreCase) Then Return line.Substring(4)
         Next
@@ -197,7 +197,7 @@ Partial Public Class AutoFillBrowserForm
 
 #Region "View Related methods"
 
-    Private Sub ToggleToolbarVisibility(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ToggleAddressBarVisibility(ByVal sender As Object, ByVal e As EventArgs)
         ViewMenuItem1.Checked = Not ViewMenuItem1.Checked
         SecondaryToolBar.Visible = ViewMenuItem1.Checked
         AddressComboBox.Visible = ViewMenuItem1.Checked
@@ -258,7 +258,7 @@ Partial Public Class AutoFillBrowserForm
 
 #Region "Profile related methods "
 
-    Private Sub ShowAndInitialize(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ShowStartupForm(ByVal sender As Object, ByVal e As EventArgs)
         Dim startForm As StartupForm = StartupForm.DefaultInstance
         startForm.Show()
         Dim userType As String = GenerateRandomString(1, 0)
@@ -332,7 +332,7 @@ Partial Public Class AutoFillBrowserForm
 
 #Region " Open Browser Dialog "
 
-    Private Sub ShowBrowserDialogA(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ShowSettingsDialog(ByVal sender As Object, ByVal e As EventArgs)
         Dim helper As ShellUIHelper = New ShellUIHelper()
         Dim args As Object
         Try
@@ -343,7 +343,7 @@ Partial Public Class AutoFillBrowserForm
         helper = Nothing
     End Sub
 
-    Private Sub ShowBrowserDialogB(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ShowSecurityDialog(ByVal sender As Object, ByVal e As EventArgs)
         Dim helper As ShellUIHelper = New ShellUIHelper()
         Dim args As Object
         Try

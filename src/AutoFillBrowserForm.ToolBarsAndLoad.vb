@@ -129,8 +129,8 @@ Partial Public Class AutoFillBrowserForm
             MsgBox(ex.Message.ToString, MsgBoxStyle.Information, "err")
         End Try
 
-        RebuildFolderTree()
-        LoadFileTree()
+        RebuildFavorites()
+        LoadCookieTree()
         LeftPanel.Width = 0
 
         keyPath = ""

@@ -34,10 +34,10 @@ Partial Public Class AutoFillBrowserForm
         AddHandler FileMenuItem12Sub1.Click, AddressOf ExportFavorites
         AddHandler EditMenuItem1.Click, AddressOf CopyPage
         AddHandler EditMenuItem4.Click, AddressOf SelectAllPage
-        AddHandler EditMenuItem6.Click, AddressOf RunFmSafely
-        AddHandler EditMenuItem3.Click, AddressOf RunFlAction
-        AddHandler ViewMenuItem0.Click, AddressOf ToggleToolbarVisibility2
-        AddHandler ViewMenuItem1.Click, AddressOf ToggleToolbarVisibility
+        AddHandler EditMenuItem6.Click, AddressOf FindOnPage
+        AddHandler EditMenuItem3.Click, AddressOf ClearPageSelection
+        AddHandler ViewMenuItem0.Click, AddressOf ToggleMainToolBarVisibility
+        AddHandler ViewMenuItem1.Click, AddressOf ToggleAddressBarVisibility
         AddHandler ViewMenuItem2.Click, AddressOf ToggleStatusBarVisibility
         AddHandler ViewMenuItem8.Click, AddressOf RefreshBrowser
         AddHandler ViewMenuItem12.Click, AddressOf ToggleFullScreen
@@ -46,9 +46,9 @@ Partial Public Class AutoFillBrowserForm
         AddHandler ViewMenuItem11.Click, AddressOf OpenCookiesFolder
         AddHandler FavoritesMenuItem0.Click, AddressOf AddToFavorites
         AddHandler FavoritesMenuItem1.Click, AddressOf OpenFavoritesFolder
-        AddHandler ToolsMenuItem0.Click, AddressOf ShowBrowserDialogA
-        AddHandler ToolsMenuItem3.Click, AddressOf ShowBrowserDialogB
-        AddHandler HelpMenuItem0.Click, AddressOf ShowAndInitialize
+        AddHandler ToolsMenuItem0.Click, AddressOf ShowSettingsDialog
+        AddHandler ToolsMenuItem3.Click, AddressOf ShowSecurityDialog
+        AddHandler HelpMenuItem0.Click, AddressOf ShowStartupForm
     End Sub
 
     'Form overrides dispose to clean up the component list.

@@ -217,9 +217,9 @@ Public Class AutoFillBrowserFormTests
         Dim path As String = IO.Path.GetTempFileName()
 
         IO.File.WriteAllText(path, "[InternetShortcut]" & vbCrLf & "URL=http://fav.example/?a=b" & vbCrLf)
-        Assert.Equal("http://fav.example/?a=b", Run(form, "ReadSplitLineFromFile", path))
+        Assert.Equal("http://fav.example/?a=b", Run(form, "ReadFavoriteUrl", path))
         IO.File.WriteAllText(path, "[InternetShortcut]" & vbCrLf)
-        Assert.Equal("", Run(form, "ReadSplitLineFromFile", path))
+        Assert.Equal("", Run(form, "ReadFavoriteUrl", path))
         IO.File.Delete(path)
     End Sub
 

@@ -13,7 +13,7 @@ Friend Module FormDriver
         Dim form As New AutoFillBrowserForm()
         Run(form, "PrepareBrowser")
         GetType(AutoFillBrowserForm).GetProperty("Browser", Hidden).SetValue(form, Run(form, "CreateBrowser"))
-        Run(form, "RebuildFolderTree")
+        Run(form, "RebuildFavorites")
         Return form
     End Function
 
