@@ -28,8 +28,7 @@ Partial Public Class AutoFillBrowserForm
             Browser.Navigate(AddressComboBox.Text)
             _historyPending = True
         ElseIf e.KeyCode = Keys.Enter AndAlso e.Control AndAlso e.Shift Then
-            Dim brwsvapt As String = "www." & AddressComboBox.Text & ".net"
-            AddressComboBox.Text = brwsvapt
+            AddressComboBox.Text = "www." & AddressComboBox.Text & ".net"
             Browser.Navigate(AddressComboBox.Text)
             _historyPending = True
         ElseIf e.KeyCode = Keys.Enter AndAlso e.Alt AndAlso e.Shift Then
@@ -162,9 +161,7 @@ Partial Public Class AutoFillBrowserForm
     End Sub
 
     Private Sub ToggleStatusBarVisibility(ByVal sender As Object, ByVal e As EventArgs)
-        Dim a As MenuItem = ViewMenuItem2
-        Dim bu As Boolean = ViewMenuItem2.Checked
-        a.Checked = Not bu
+        ViewMenuItem2.Checked = Not ViewMenuItem2.Checked
         MainStatusBar.Visible = ViewMenuItem2.Checked
         MainProgressBar.Visible = ViewMenuItem2.Checked
     End Sub

@@ -54,12 +54,7 @@ Partial Public Class AutoFillBrowserForm
     End Sub
 
     Private Sub LayoutToolbarControls()
-        Dim lbl As Label
-        Dim btn As ToolBar.ToolBarButtonCollection
-        Dim i As Integer = 0
-        lbl = FieldsLabel
-        btn = SecondaryToolBar.Buttons
-        lbl.Left = btn(i).Rectangle.Left
+        FieldsLabel.Left = SecondaryToolBar.Buttons(0).Rectangle.Left
         FieldsLabel.Top = SecondaryToolBar.Top + 2
         AddressComboBox.Left = FieldsLabel.Left + FieldsLabel.Width
         AddressComboBox.Top = FieldsLabel.Top + 2

@@ -57,11 +57,7 @@ Partial Public Class AutoFillBrowserForm
                     End Try
                 Case "Print"
                     Try
-                        Dim pvaOut As Object
-                        pvaOut = System.Reflection.Missing.Value
-                        Dim pvaIn As Object
-                        pvaIn = System.Reflection.Missing.Value
-                        Browser.ExecWB(SHDocVw.OLECMDID.OLECMDID_PRINT, SHDocVw.OLECMDEXECOPT.OLECMDEXECOPT_DODEFAULT, pvaIn, pvaOut)
+                        Browser.ExecWB(SHDocVw.OLECMDID.OLECMDID_PRINT, SHDocVw.OLECMDEXECOPT.OLECMDEXECOPT_DODEFAULT, System.Reflection.Missing.Value, System.Reflection.Missing.Value)
                     Catch ex As Exception
                         MessageBox.Show(ex.Message.ToString, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End Try
@@ -74,7 +70,7 @@ Partial Public Class AutoFillBrowserForm
                 Case Else
             End Select
         Catch ex As Exception
-            MsgBox(ex.ToString, 16)
+            MsgBox(ex.ToString, MsgBoxStyle.Critical)
         End Try
 
     End Sub
