@@ -75,31 +75,31 @@ Partial Public Class AutoFillBrowserForm
         CookiesTreeView.Nodes.Add("")
         CookiesTreeView.Nodes(0).ImageIndex = 20
         CookiesTreeView.Nodes(0).SelectedImageIndex = 20
-        Dim ite As TreeNode
+        Dim node As TreeNode
         Try
 
-            Dim f() As String = IO.Directory.GetFiles(Environment.GetFolderPath(Environment.SpecialFolder.Cookies))
-            Dim digit As Int16
-            Dim array() As String
-            For Each Str0 As String In f
-                If InStr(Str0, "", CompareMethod.Text) <> 0 Then
-                    ite = New TreeNode
-                    array = Split(Str0, "", -1, CompareMethod.Text)
-                    digit = UBound(array)
-                    ite.ImageIndex = 20
-                    ite.SelectedImageIndex = 20
-                    With ite
-                        .Tag = Str0
-                        .Text = array(digit)
+            Dim files() As String = IO.Directory.GetFiles(Environment.GetFolderPath(Environment.SpecialFolder.Cookies))
+            Dim lastIndex As Int16
+            Dim parts() As String
+            For Each cookiePath As String In files
+                If InStr(cookiePath, "", CompareMethod.Text) <> 0 Then
+                    node = New TreeNode
+                    parts = Split(cookiePath, "", -1, CompareMethod.Text)
+                    lastIndex = UBound(parts)
+                    node.ImageIndex = 20
+                    node.SelectedImageIndex = 20
+                    With node
+                        .Tag = cookiePath
+                        .Text = parts(lastIndex)
                     End With
-                    CookiesTreeView.Nodes(0).Nodes.Add(ite)
+                    CookiesTreeView.Nodes(0).Nodes.Add(node)
                 End If
-            Next Str0
+            Next cookiePath
         Catch ex As Exception
             MessageBox.Show(ex.Message.ToString, "", MessageBoxButtons.OK, _
                             MessageBoxIcon.Error)
         End Try
-        ite = Nothing
+        node = Nothing
         CookiesTreeView.ExpandAll()
     End Sub
 
@@ -138,18 +138,18 @@ Partial Public Class AutoFillBrowserForm
     Private Sub OnDeleteSelectedClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
             If _selectedNode.Tag IsNot Nothing Then
-                Const sel = 1
-                Dim result1 As DialogResult
-                Dim files As String
+                Const cookieTab = 1
+                Dim result As DialogResult
+                Dim cookiePath As String
                 Select Case LeftTabControl.SelectedIndex
-                    Case sel
-                        Dim str3 As String = "" + _selectedNode.Text + ""
-                        Dim str4 As String = ""
+                    Case cookieTab
+                        Dim message As String = "" + _selectedNode.Text + ""
+                        Dim caption As String = ""
 
-                        result1 = MessageBox.Show(str3, str4, MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
-                        If result1 = Windows.Forms.DialogResult.Yes Then
-                            files = CType(_selectedNode.Tag, String)
-                            File.Delete(files)
+                        result = MessageBox.Show(message, caption, MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
+                        If result = Windows.Forms.DialogResult.Yes Then
+                            cookiePath = CType(_selectedNode.Tag, String)
+                            File.Delete(cookiePath)
                         End If
                 End Select
             End If
