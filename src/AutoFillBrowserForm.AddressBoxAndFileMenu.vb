@@ -1,7 +1,7 @@
 Partial Public Class AutoFillBrowserForm
     Inherits System.Windows.Forms.Form
 
-#Region " Initialization of Things "
+#Region " Address box and File menu "
 
     Dim _isBusy As Boolean
     Dim _historyPending As Boolean

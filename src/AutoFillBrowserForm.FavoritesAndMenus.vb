@@ -4,7 +4,7 @@ Imports SHDocVw
 Partial Public Class AutoFillBrowserForm
     Inherits System.Windows.Forms.Form
 
-#Region "NEW CODE"
+#Region "Edit menu"
 
     Private Sub CopyPage(ByVal sender As Object, ByVal e As EventArgs)
         Try

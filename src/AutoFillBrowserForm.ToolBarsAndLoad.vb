@@ -208,7 +208,7 @@ Partial Public Class AutoFillBrowserForm
         SaveUrls()
     End Sub
 
-#Region "CheckBoxs"
+#Region "Saved addresses"
 
     Private Sub LoadSavedUrls()
         Dim oReg As RegistryKey
